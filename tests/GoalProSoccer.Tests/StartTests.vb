@@ -50,4 +50,38 @@ Public Class StartTests
                    Assert.Equal("Rovers", vteamname)
                End Sub)
     End Sub
+
+    <Fact>
+    Sub SoundChoiceIsSavedForNextRun()
+        Ui.Run(Sub()
+                   Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
+                   menu.Show()
+                   Dim was As Boolean = GoalProSoccer.My.Settings.Presound
+                   menu.Menu_Sound.PerformClick()
+                   GoalProSoccer.My.Settings.Reload()
+                   Assert.Equal(Not was, GoalProSoccer.My.Settings.Presound)
+                   Assert.Equal(If(was, "SOUND OFF", "SOUND ON"), menu.Menu_Sound.Text)
+                   menu.Menu_Sound.PerformClick()
+                   GoalProSoccer.My.Settings.Reload()
+                   Assert.Equal(was, GoalProSoccer.My.Settings.Presound)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub HelpWindowShowsItsTabsAndGoesBack()
+        Ui.Run(Sub()
+                   Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
+                   menu.Show()
+                   menu.Button9.PerformClick()
+                   Dim help = GoalProSoccer.My.MyProject.Forms.Form6
+                   Assert.True(help.Visible)
+                   Assert.False(menu.Visible)
+                   Assert.Equal({"INTRODUCTION", "HOW TO PLAY", "BEHIND THE NUMBERS", "COMPUTER AI", "CHANGES FROM TABLETOP"},
+                                help.TabControl1.TabPages.Cast(Of TabPage).Select(Function(t) t.Text).ToArray())
+                   Assert.All(help.TabControl1.TabPages.Cast(Of TabPage), Sub(t) Assert.NotEmpty(t.Controls(0).Text))
+                   help.Button1.PerformClick()
+                   Assert.True(menu.Visible)
+                   Assert.False(help.Visible)
+               End Sub)
+    End Sub
 End Class
