@@ -4,6 +4,327 @@ Partial Public Class Createfromcard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' Sets the form up for edittype: CARD and EDIT show the rating lists, STAT the goals and
+    ''' games boxes and the goalkeeper and goals-per-game lists. Every list gets a starting choice,
+    ''' and EDIT then fills every control from craw.
+    ''' </summary>
+    Private Sub Createfromcard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Lists left without a choice would be written as empty fields, which the menu and the
+        ' match cannot read. Starters run from defence down to the forwards, as Label26 asks.
+        player1pos.SelectedIndex = 0
+        player2pos.SelectedIndex = 0
+        player3pos.SelectedIndex = 0
+        player4pos.SelectedIndex = 0
+        player5pos.SelectedIndex = 2
+        player6pos.SelectedIndex = 2
+        player7pos.SelectedIndex = 2
+        player8pos.SelectedIndex = 2
+        player9pos.SelectedIndex = 4
+        player10pos.SelectedIndex = 4
+        player11pos.SelectedIndex = 0
+        player12pos.SelectedIndex = 0
+        player13pos.SelectedIndex = 2
+        player14pos.SelectedIndex = 2
+        player16pos.SelectedIndex = 4
+
+        ' Goalkeepers start at "8" (Average), field players at "0" and the team at "D", the
+        ' middle of each list.
+        player0rat.SelectedIndex = 2
+        player1rat.SelectedIndex = 0
+        player2rat.SelectedIndex = 0
+        player3rat.SelectedIndex = 0
+        player4rat.SelectedIndex = 0
+        player5rat.SelectedIndex = 0
+        player6rat.SelectedIndex = 0
+        player7rat.SelectedIndex = 0
+        player8rat.SelectedIndex = 0
+        player9rat.SelectedIndex = 0
+        player10rat.SelectedIndex = 0
+        player11rat.SelectedIndex = 0
+        player12rat.SelectedIndex = 0
+        player13rat.SelectedIndex = 0
+        player14rat.SelectedIndex = 0
+        player16rat.SelectedIndex = 0
+        player15rat.SelectedIndex = 2
+        HOFF.SelectedIndex = 3
+        ROFF.SelectedIndex = 3
+        HDEF.SelectedIndex = 3
+        RDEF.SelectedIndex = 3
+        gk0rat.SelectedIndex = 2
+        gk1rat.SelectedIndex = 2
+        HSG.SelectedIndex = 3
+        RSG.SelectedIndex = 3
+        HAG.SelectedIndex = 3
+        RAG.SelectedIndex = 3
+        ' This also fills levelinfo through leaguelevel_SelectedIndexChanged.
+        leaguelevel.SelectedIndex = 0
+
+        If edittype = "STAT" Then
+            ' The STAT controls sit where the designer put the CARD ones, so the CARD ones are
+            ' hidden and the STAT ones shown in their place.
+            player0rat.Visible = False
+            player1rat.Visible = False
+            player2rat.Visible = False
+            player3rat.Visible = False
+            player4rat.Visible = False
+            player5rat.Visible = False
+            player6rat.Visible = False
+            player7rat.Visible = False
+            player8rat.Visible = False
+            player9rat.Visible = False
+            player10rat.Visible = False
+            player11rat.Visible = False
+            player12rat.Visible = False
+            player13rat.Visible = False
+            player14rat.Visible = False
+            player16rat.Visible = False
+            player15rat.Visible = False
+            upperrat.Visible = False
+            lowerrat.Visible = False
+            HOFF.Visible = False
+            ROFF.Visible = False
+            HDEF.Visible = False
+            RDEF.Visible = False
+            homeoffense.Visible = False
+            roadoffense.Visible = False
+            homedefense.Visible = False
+            roaddefense.Visible = False
+            Label23.Visible = False
+
+            player1gp.Visible = True
+            player1g.Visible = True
+            player2gp.Visible = True
+            player2g.Visible = True
+            player3gp.Visible = True
+            player3g.Visible = True
+            player4gp.Visible = True
+            player4g.Visible = True
+            player5gp.Visible = True
+            player5g.Visible = True
+            player6gp.Visible = True
+            player6g.Visible = True
+            player7gp.Visible = True
+            player7g.Visible = True
+            player8gp.Visible = True
+            player8g.Visible = True
+            player9gp.Visible = True
+            player9g.Visible = True
+            player10gp.Visible = True
+            player10g.Visible = True
+            player11gp.Visible = True
+            player11g.Visible = True
+            player12gp.Visible = True
+            player12g.Visible = True
+            player13gp.Visible = True
+            player13g.Visible = True
+            player14gp.Visible = True
+            player14g.Visible = True
+            player16gp.Visible = True
+            player16g.Visible = True
+            gk0rat.Visible = True
+            gk1rat.Visible = True
+            uppergpg.Visible = True
+            lowergpg.Visible = True
+            HSG.Visible = True
+            RSG.Visible = True
+            HAG.Visible = True
+            RAG.Visible = True
+            homegoalgame.Visible = True
+            roadgoalsgame.Visible = True
+            homeallowedgame.Visible = True
+            roadallowedgame.Visible = True
+            Label7.Visible = True
+        Else
+            ' CARD and EDIT keep the designer's rating lists. Label7 is the STAT note and lies
+            ' over Label23, the rating note.
+            Label7.Visible = False
+            Label23.Visible = True
+        End If
+
+        If edittype = "EDIT" Then
+            ' craw holds the fields of the .gps file in the order Button3_Click writes them:
+            ' names 0-2, abbreviation 3, stadium 5, background 6-8, text colour 9-11, league 12,
+            ' country 13, level 14, ratings 15-18, then position, name and rating of each player
+            ' from field 19, with player16 before player15.
+            Teamname1.Text = craw(0)
+            Teamname2.Text = craw(1)
+            teamabb.Text = craw(3)
+            stadium.Text = craw(5)
+            namebackR.Text = craw(6)
+            namebackG.Text = craw(7)
+            namebackB.Text = craw(8)
+            nameforeR.Text = craw(9)
+            nameforeG.Text = craw(10)
+            nameforeB.Text = craw(11)
+            league.Text = craw(12)
+            country.Text = craw(13)
+            ' SelectedItem finds the entry with the same text. A value that is not in the list
+            ' leaves the starting choice in place.
+            leaguelevel.SelectedItem = craw(14)
+            HOFF.SelectedItem = craw(15)
+            ROFF.SelectedItem = craw(16)
+            HDEF.SelectedItem = craw(17)
+            RDEF.SelectedItem = craw(18)
+
+            player0.Text = craw(20)
+            player0rat.SelectedItem = craw(21)
+            player1pos.SelectedItem = craw(22)
+            player1.Text = craw(23)
+            player1rat.SelectedItem = craw(24)
+            player2pos.SelectedItem = craw(25)
+            player2.Text = craw(26)
+            player2rat.SelectedItem = craw(27)
+            player3pos.SelectedItem = craw(28)
+            player3.Text = craw(29)
+            player3rat.SelectedItem = craw(30)
+            player4pos.SelectedItem = craw(31)
+            player4.Text = craw(32)
+            player4rat.SelectedItem = craw(33)
+            player5pos.SelectedItem = craw(34)
+            player5.Text = craw(35)
+            player5rat.SelectedItem = craw(36)
+            player6pos.SelectedItem = craw(37)
+            player6.Text = craw(38)
+            player6rat.SelectedItem = craw(39)
+            player7pos.SelectedItem = craw(40)
+            player7.Text = craw(41)
+            player7rat.SelectedItem = craw(42)
+            player8pos.SelectedItem = craw(43)
+            player8.Text = craw(44)
+            player8rat.SelectedItem = craw(45)
+            player9pos.SelectedItem = craw(46)
+            player9.Text = craw(47)
+            player9rat.SelectedItem = craw(48)
+            player10pos.SelectedItem = craw(49)
+            player10.Text = craw(50)
+            player10rat.SelectedItem = craw(51)
+            player11pos.SelectedItem = craw(52)
+            player11.Text = craw(53)
+            player11rat.SelectedItem = craw(54)
+            player12pos.SelectedItem = craw(55)
+            player12.Text = craw(56)
+            player12rat.SelectedItem = craw(57)
+            player13pos.SelectedItem = craw(58)
+            player13.Text = craw(59)
+            player13rat.SelectedItem = craw(60)
+            player14pos.SelectedItem = craw(61)
+            player14.Text = craw(62)
+            player14rat.SelectedItem = craw(63)
+            player16pos.SelectedItem = craw(64)
+            player16.Text = craw(65)
+            player16rat.SelectedItem = craw(66)
+            player15.Text = craw(68)
+            player15rat.SelectedItem = craw(69)
+
+            ' The preview shows the name as the menu does: field 1 joins only when field 2 is
+            ' not "0".
+            If craw(2) = "0" Then
+                homename.Text = craw(0)
+            Else
+                homename.Text = craw(0) & " " & craw(1)
+            End If
+            homename.ForeColor = Color.FromArgb(CInt(craw(9)), CInt(craw(10)), CInt(craw(11)))
+            homename.BackColor = Color.FromArgb(CInt(craw(6)), CInt(craw(7)), CInt(craw(8)))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Picks the text colour of the team name and puts it in the preview and the R, G, B boxes.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Cancel leaves the colour as it was.
+        If ColorDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            homename.ForeColor = ColorDialog1.Color
+            nameforeactiver = ColorDialog1.Color.R
+            nameforeactiveg = ColorDialog1.Color.G
+            nameforeactiveb = ColorDialog1.Color.B
+            nameforeR.Text = nameforeactiver.ToString
+            nameforeG.Text = nameforeactiveg.ToString
+            nameforeB.Text = nameforeactiveb.ToString
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Picks the background colour of the team name and puts it in the preview and the R, G, B
+    ''' boxes.
+    ''' </summary>
+    Private Sub namebackchange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles namebackchange.Click
+        If ColorDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            homename.BackColor = ColorDialog2.Color
+            namebackactiver = ColorDialog2.Color.R
+            namebackactiveg = ColorDialog2.Color.G
+            namebackactiveb = ColorDialog2.Color.B
+            namebackR.Text = namebackactiver.ToString
+            namebackG.Text = namebackactiveg.ToString
+            namebackB.Text = namebackactiveb.ToString
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lets only digits and backspace into the colour boxes and the goals and games boxes, which
+    ''' Button3_Click converts with CInt.
+    ''' </summary>
+    Private Sub nameforeR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles nameforeR.KeyPress, nameforeG.KeyPress, nameforeB.KeyPress, namebackR.KeyPress, namebackG.KeyPress, namebackB.KeyPress, player1gp.KeyPress, player1g.KeyPress, player2gp.KeyPress, player2g.KeyPress, player3gp.KeyPress, player3g.KeyPress, player4gp.KeyPress, player4g.KeyPress, player5gp.KeyPress, player5g.KeyPress, player6gp.KeyPress, player6g.KeyPress, player7gp.KeyPress, player7g.KeyPress, player8gp.KeyPress, player8g.KeyPress, player9gp.KeyPress, player9g.KeyPress, player10gp.KeyPress, player10g.KeyPress, player11gp.KeyPress, player11g.KeyPress, player12gp.KeyPress, player12g.KeyPress, player13gp.KeyPress, player13g.KeyPress, player14gp.KeyPress, player14g.KeyPress, player16gp.KeyPress, player16g.KeyPress
+        ' Character code 8 is backspace, and 48-57 are the characters "0" to "9".
+        If Not (Asc(e.KeyChar) = 8) Then
+            If Not (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Then
+                e.KeyChar = Chr(0)
+                e.Handled = True
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the comma (code 44) out of the names, which are written into the comma-separated
+    ''' team file, where a comma would shift every later field.
+    ''' </summary>
+    Private Sub Teamname1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Teamname1.KeyPress, Teamname2.KeyPress, teamabb.KeyPress, player0.KeyPress, player1.KeyPress, player2.KeyPress, player3.KeyPress, player4.KeyPress, player5.KeyPress, player6.KeyPress, player7.KeyPress, player8.KeyPress, player9.KeyPress, player10.KeyPress, player11.KeyPress, player12.KeyPress, player13.KeyPress, player14.KeyPress, player15.KeyPress, player16.KeyPress
+        If Asc(e.KeyChar) = 44 Then
+            e.KeyChar = Chr(0)
+            e.Handled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Tells what the chosen league level means. Form2's defensecalc compares the two teams'
+    ''' levels.
+    ''' </summary>
+    Private Sub leaguelevel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles leaguelevel.SelectedIndexChanged
+        Dim levelline As String
+        If leaguelevel.SelectedIndex = 0 Then
+            levelline = "Level 1: the top division of a country, or a national team. This is the highest level."
+        ElseIf leaguelevel.SelectedIndex = 1 Then
+            levelline = "Level 2: the second division of a country, one step below the top."
+        ElseIf leaguelevel.SelectedIndex = 2 Then
+            levelline = "Level 3: the third division of a country."
+        ElseIf leaguelevel.SelectedIndex = 3 Then
+            levelline = "Level 4: the fourth division of a country, or the top division of a small one."
+        ElseIf leaguelevel.SelectedIndex = 4 Then
+            levelline = "Level 5: semi-professional or regional football."
+        Else
+            levelline = "Level 6: amateur, youth or local football, the lowest level."
+        End If
+        ' Form2.7.vb shifts defence toward the team from the higher level (the lower number), by
+        ' more the further apart the two levels are.
+        levelinfo.Text = levelline & " When two teams from different levels meet, the team from the higher level (lower number) is harder to score against, the more so the further apart the levels are."
+    End Sub
+
+    ''' <summary>
+    ''' End stops the application at once, as the menu's EXIT does.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        End
+    End Sub
+
+    ''' <summary>
+    ''' Goes back to the menu, the Intro default instance, and closes the editor.
+    ''' </summary>
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Intro.Show()
+        Me.Close()
+    End Sub
+
+    ''' <summary>
     ''' Checks the form, fills and clamps defaults, works out ratings in STAT mode, then writes the
     ''' team as a comma-separated .gps text file.
     ''' </summary>
