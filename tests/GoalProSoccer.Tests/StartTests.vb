@@ -24,6 +24,10 @@ Public Class StartTests
         Next
         Assert.NotNull(menu)
         Assert.Equal("SplashScreen1", seen(0))
+        For wait = 1 To 50
+            If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "SplashScreen1") Then Exit For
+            Thread.Sleep(100)
+        Next
     End Sub
 
     <Fact>

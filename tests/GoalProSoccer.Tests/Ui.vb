@@ -48,7 +48,7 @@ Module Ui
     Sub ChooseFile(ByVal filepath As String, ByVal button As Button)
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
-                                    For Each dialog As Form In Application.OpenForms
+                                    For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                         If dialog.GetType().Name <> "DialogForm" Then Continue For
                                         answer.Stop()
                                         For Each c As Control In dialog.Controls
@@ -90,7 +90,7 @@ Module Ui
         Dim seen As String = ""
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
-                                    For Each box As Form In Application.OpenForms
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form).ToArray()
                                         If box.GetType().Name <> "MessageBoxForm" Then Continue For
                                         seen &= box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box) & vbLf
                                         box.Close()
