@@ -80,6 +80,9 @@ Partial Public Class Form2
                 Else
                     vcpushootcalc()
                 End If
+                ' The pending button had stopped auto roll and, in zone 8, NEXT; both start again.
+                NEXTBUTTON.Enabled = True
+                If AutorollBox.Checked = True Then Timer1.Enabled = True
             Else
                 vsubbutton.Visible = False
             End If
@@ -107,6 +110,8 @@ Partial Public Class Form2
                 Else
                     hcpushootcalc()
                 End If
+                NEXTBUTTON.Enabled = True
+                If AutorollBox.Checked = True Then Timer1.Enabled = True
             Else
                 hsubbutton.Visible = False
             End If
