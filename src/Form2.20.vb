@@ -14,7 +14,7 @@ Partial Public Class Form2
             Do Until b = 10
                 ' Rows whose column 3 is "R" or "YR", or starts with "-", keep their "-" mark and
                 ' stay out of the next pass. Every other row gets its name restored.
-                If Visitorstarters(3, b).Value <> "R" And Visitorstarters(3, b).Value.substring(0, 1) <> "-" And Visitorstarters(3, b).Value <> "YR" Then
+                If Visitorstarters(3, b).Value <> "R" And Not Visitorstarters(3, b).Value.StartsWith("-") And Visitorstarters(3, b).Value <> "YR" Then
                     ' Remove(0, 1) drops the leading mark, so "-Smith" becomes "Smith". The cell
                     ' must not be empty, or Remove throws.
                     Dim lname As String = Visitorstarters(1, b).Value.remove(0, 1) 'create a string variable of the last name in each loop
