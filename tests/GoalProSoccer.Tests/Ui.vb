@@ -49,7 +49,7 @@ Module Ui
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
                                     For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If dialog.GetType().Name <> "DialogForm" Then Continue For
+                                        If dialog.GetType().Name <> "DialogForm" Or Not dialog.Visible Then Continue For
                                         answer.Stop()
                                         For Each c As Control In dialog.Controls
                                             If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = filepath
@@ -91,7 +91,7 @@ Module Ui
         Dim answer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
                                     For Each box As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If box.GetType().Name <> "MessageBoxForm" Then Continue For
+                                        If box.GetType().Name <> "MessageBoxForm" Or Not box.Visible Then Continue For
                                         seen &= box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box) & vbLf
                                         box.Close()
                                         Exit For
