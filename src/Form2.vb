@@ -3,6 +3,8 @@ Partial Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' defensecalc rates the home defence from this pair, as it rates the visitors' from vraw(18) & hraw(15).
+        hdefensecheck = hraw(17) & vraw(16)
         defensecalc()
         ' These values are not local, so they are reset here before the rest of the load reads or
         ' displays anything.

@@ -102,6 +102,54 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property zone1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone1"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone2() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone2"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone3() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone3"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone4() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone4"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone5() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone5"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone6() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone6"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone7() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone7"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property zone8() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("zone8"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
         Friend ReadOnly Property shortwhistle() As System.IO.UnmanagedMemoryStream
             Get
                 Return ResourceManager.GetStream("shortwhistle")
