@@ -67,7 +67,8 @@ Module Ui
 
     ''' <summary>
     ''' Ends any match still open by its NEW MATCH button, loads home.gps and visitor.gps in the
-    ''' menu, lets setup choose the options, then advances to the game and returns its Form2.
+    ''' menu, sets its starting options and lets setup change them, then advances to the game and
+    ''' returns its Form2.
     ''' </summary>
     Function StartMatch(Optional ByVal setup As Action(Of GoalProSoccer.Intro) = Nothing) As GoalProSoccer.Form2
         For Each open In Application.OpenForms.OfType(Of GoalProSoccer.Form2)().ToArray()
@@ -77,6 +78,14 @@ Module Ui
         menu.Show()
         ChooseFile(DataFile("home.gps"), menu.Button1)
         ChooseFile(DataFile("visitor.gps"), menu.Button2)
+        ' The menu's own starting options, whatever an earlier test chose.
+        menu.ComboBox1.SelectedIndex = 0
+        menu.ComboBox2.SelectedIndex = 0
+        menu.ComboBox3.SelectedIndex = 0
+        menu.subs.SelectedIndex = 2
+        menu.vcontrol.SelectedIndex = 0
+        menu.hcontrol.SelectedIndex = 0
+        menu.secondleg.Checked = False
         If setup IsNot Nothing Then setup(menu)
         menu.Button3.PerformClick()
         Return Application.OpenForms.OfType(Of GoalProSoccer.Form2)().Last()
