@@ -1,33 +1,34 @@
 Imports System.Drawing
-Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class StartTests
     <Fact>
     Sub StartShowsSplashThenMenu()
-        Dim seen As New List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToArray()
-        Dim app As New Thread(Sub() GetType(GoalProSoccer.Intro).Assembly.EntryPoint.Invoke(Nothing, {New String() {}}))
-        app.SetApartmentState(ApartmentState.STA)
-        app.IsBackground = True
-        app.Start()
-        Dim menu As Form = Nothing
-        For wait = 1 To 300
-            Thread.Sleep(100)
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                If before.Contains(f) Or Not f.Visible Then Continue For
-                If Not seen.Contains(f.Name) Then seen.Add(f.Name)
-                If f.Name = "Intro" Then menu = f
-            Next
-            If menu IsNot Nothing Then Exit For
-        Next
-        Assert.NotNull(menu)
-        Assert.Equal("SplashScreen1", seen(0))
-        For wait = 1 To 50
-            If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = "SplashScreen1") Then Exit For
-            Thread.Sleep(100)
-        Next
+        ' The program runs on the tests' own thread, which Mono's forms share one screen
+        ' connection with; it starts with no form open and ends when its menu is closed.
+        Ui.Run(Sub()
+                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                       f.Dispose()
+                   Next
+                   Dim seen As New List(Of String)
+                   Dim watch As New System.Windows.Forms.Timer With {.Interval = 50}
+                   AddHandler watch.Tick, Sub()
+                                              Dim open = Application.OpenForms.Cast(Of Form).ToArray()
+                                              For Each f In open
+                                                  If f.Visible And Not seen.Contains(f.Name) Then seen.Add(f.Name)
+                                              Next
+                                              Dim menu = open.FirstOrDefault(Function(f) f.Name = "Intro" And f.Visible)
+                                              If menu IsNot Nothing And Not open.Any(Function(f) f.Name = "SplashScreen1") Then
+                                                  watch.Stop()
+                                                  menu.Close()
+                                              End If
+                                          End Sub
+                   watch.Start()
+                   GetType(GoalProSoccer.Intro).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
+                   watch.Dispose()
+                   Assert.Equal({"SplashScreen1", "Intro"}, seen.ToArray())
+               End Sub)
     End Sub
 
     <Fact>
