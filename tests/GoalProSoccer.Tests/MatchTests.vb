@@ -17,14 +17,39 @@ Public Class MatchTests
         Ui.Run(Sub()
                    Dim game = Ui.StartMatch()
                    vscore = 2
-                   timer = 50
+                   Module1.timer = 50
                    clockrun = True
                    game.Button2.PerformClick()
                    Assert.True(game.IsDisposed)
                    Assert.True(GoalProSoccer.My.MyProject.Forms.Intro.Visible)
                    Assert.Equal(0, vscore)
-                   Assert.Equal(0, timer)
+                   Assert.Equal(0, Module1.timer)
                    Assert.False(clockrun)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub QuickSimRollsOnByItselfAtTheSpeedSet()
+        Ui.Run(Sub()
+                   Dim game = Ui.StartMatch()
+                   game.Button6.PerformClick()
+                   game.Button4.PerformClick()
+                   Assert.Equal("SPEED [75%]", game.Button4.Text)
+                   Assert.Equal(5000, game.Timer1.Interval)
+                   game.Button10.PerformClick()
+                   Assert.Equal("CPU", game.V_CONTROL.Text)
+                   Assert.Equal("CPU", game.H_CONTROL.Text)
+                   Assert.Equal("SOUND [OFF]", game.Button1.Text)
+                   Assert.Equal(100, game.Timer1.Interval)
+                   Assert.False(game.OPTION_PANEL.Visible)
+                   Dim wait = 0
+                   Do Until Module1.timer >= 3 Or wait = 500
+                       Application.DoEvents()
+                       Threading.Thread.Sleep(10)
+                       wait += 1
+                   Loop
+                   game.AutorollBox.Checked = False
+                   Assert.True(Module1.timer >= 3)
                End Sub)
     End Sub
 End Class

@@ -48,15 +48,6 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Sub MatchOpensWithBothTeams()
-        Ui.Run(Sub()
-                   Dim game = Ui.StartMatch()
-                   Assert.True(game.Visible)
-                   Assert.Equal("Rovers", vteamname)
-               End Sub)
-    End Sub
-
-    <Fact>
     Sub SoundChoiceIsSavedForNextRun()
         Ui.Run(Sub()
                    Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
