@@ -6,18 +6,10 @@ Public Class MenuTests
         form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {sender, e})
     End Sub
 
-    Private Shared Function Loaded() As GoalProSoccer.Intro
-        Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
-        menu.Show()
-        Ui.ChooseFile(Ui.DataFile("home.gps"), menu.Button1)
-        Ui.ChooseFile(Ui.DataFile("visitor.gps"), menu.Button2)
-        Return menu
-    End Function
-
     <Fact>
     Sub VisitingTeamLoadsIntoMenu()
         Ui.Run(Sub()
-                   Dim menu = Loaded()
+                   Dim menu = Ui.LoadTeams()
                    Assert.Equal("Rovers", menu.visitorname.Text)
                    Assert.Equal(Color.FromArgb(200, 0, 0).ToArgb(), menu.visitorname.BackColor.ToArgb())
                    Assert.Equal("Wales - (South League)", menu.visitorlocale.Text)
@@ -30,7 +22,7 @@ Public Class MenuTests
     <Fact>
     Sub StarterSwapsWithBenchAndKeeperOnlyWithLastRow()
         Ui.Run(Sub()
-                   Dim menu = Loaded()
+                   Dim menu = Ui.LoadTeams()
                    menu.homestarters.CurrentCell = menu.homestarters.Rows(3).Cells(1)
                    menu.homebench.CurrentCell = menu.homebench.Rows(2).Cells(1)
                    menu.Button4.PerformClick()
@@ -49,7 +41,7 @@ Public Class MenuTests
     <Fact>
     Sub ScratchedBenchPlayerCannotComeOnUntilUnscratched()
         Ui.Run(Sub()
-                   Dim menu = Loaded()
+                   Dim menu = Ui.LoadTeams()
                    menu.homebench.CurrentCell = menu.homebench.Rows(1).Cells(1)
                    Raise(menu, "homebench_CellDoubleClick", menu.homebench, New DataGridViewCellEventArgs(1, 1))
                    Assert.Equal("-Lou Spare", menu.homebench.Rows(1).Cells(1).Value)
@@ -67,7 +59,7 @@ Public Class MenuTests
     <Fact>
     Sub VenueBoldsRatingsInForceAndFirstLegTakesDigitsOnly()
         Ui.Run(Sub()
-                   Dim menu = Loaded()
+                   Dim menu = Ui.LoadTeams()
                    menu.ComboBox3.SelectedIndex = 1
                    Assert.True(menu.home_ro.Font.Bold)
                    Assert.False(menu.home_ho.Font.Bold)

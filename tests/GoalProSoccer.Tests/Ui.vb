@@ -66,6 +66,17 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' Shows the menu and loads home.gps and visitor.gps into it, as a user does.
+    ''' </summary>
+    Function LoadTeams() As GoalProSoccer.Intro
+        Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
+        menu.Show()
+        ChooseFile(DataFile("home.gps"), menu.Button1)
+        ChooseFile(DataFile("visitor.gps"), menu.Button2)
+        Return menu
+    End Function
+
+    ''' <summary>
     ''' Ends any match still open by its NEW MATCH button, loads home.gps and visitor.gps in the
     ''' menu, sets its starting options and lets setup change them, then advances to the game and
     ''' returns its Form2.
@@ -74,10 +85,7 @@ Module Ui
         For Each open In Application.OpenForms.OfType(Of GoalProSoccer.Form2)().ToArray()
             open.Button2.PerformClick()
         Next
-        Dim menu = GoalProSoccer.My.MyProject.Forms.Intro
-        menu.Show()
-        ChooseFile(DataFile("home.gps"), menu.Button1)
-        ChooseFile(DataFile("visitor.gps"), menu.Button2)
+        Dim menu = LoadTeams()
         ' The menu's own starting options, whatever an earlier test chose.
         menu.ComboBox1.SelectedIndex = 0
         menu.ComboBox2.SelectedIndex = 0
