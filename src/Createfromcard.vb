@@ -9,6 +9,7 @@ Partial Public Class Createfromcard
     ''' and EDIT then fills every control from craw.
     ''' </summary>
     Private Sub Createfromcard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(Me.ClientSize.Width, Math.Max(Me.ClientSize.Height, player15rat.Bottom + 2))
         ' Lists left without a choice would be written as empty fields, which the menu and the
         ' match cannot read. Starters run from defence down to the forwards, as Label26 asks.
         player1pos.SelectedIndex = 0
@@ -351,10 +352,10 @@ Partial Public Class Createfromcard
         ElseIf teamabb.Text = "" Or teamabb.Text = " " Then
             result = MsgBox("Please add the team's abbreviation.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
 
-        ElseIf player0.Text = "" Or player1.Text = "" Or player2.Text = "" Or player3.Text = "" Or player4.Text = "" Or player5.Text = "" Or player6.Text = "" Or player7.Text = "" Or player8.Text = "" Or player9.Text = "" Or player10.Text = "" Or player11.Text = "" Or player12.Text = "" Or player13.Text = "" Or player14.Text = "" Or player15.Text = "" Then
+        ElseIf player0.Text = "" Or player1.Text = "" Or player2.Text = "" Or player3.Text = "" Or player4.Text = "" Or player5.Text = "" Or player6.Text = "" Or player7.Text = "" Or player8.Text = "" Or player9.Text = "" Or player10.Text = "" Or player11.Text = "" Or player12.Text = "" Or player13.Text = "" Or player14.Text = "" Or player15.Text = "" Or player16.Text = "" Then
             result = MsgBox("Please make sure all player spots are filled.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
 
-        ElseIf player0.Text = " " Or player1.Text = " " Or player2.Text = " " Or player3.Text = " " Or player4.Text = " " Or player5.Text = " " Or player6.Text = " " Or player7.Text = " " Or player8.Text = " " Or player9.Text = " " Or player10.Text = " " Or player11.Text = " " Or player12.Text = " " Or player13.Text = " " Or player14.Text = " " Or player15.Text = " " Then
+        ElseIf player0.Text = " " Or player1.Text = " " Or player2.Text = " " Or player3.Text = " " Or player4.Text = " " Or player5.Text = " " Or player6.Text = " " Or player7.Text = " " Or player8.Text = " " Or player9.Text = " " Or player10.Text = " " Or player11.Text = " " Or player12.Text = " " Or player13.Text = " " Or player14.Text = " " Or player15.Text = " " Or player16.Text = " " Then
             result = MsgBox("Please make sure all player spots are filled.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
         Else
 

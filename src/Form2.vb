@@ -3,6 +3,7 @@ Partial Public Class Form2
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        Me.ClientSize = New Size(Me.ClientSize.Width, Math.Max(Me.ClientSize.Height, NEXTBUTTON.Bottom + 2))
         ' defensecalc rates the home defence from this pair, as it rates the visitors' from vraw(18) & hraw(15).
         hdefensecheck = hraw(17) & vraw(16)
         defensecalc()

@@ -5,6 +5,7 @@ Public Class Intro
     ''' hosts, and HUMAN for both teams.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ClientSize = New Size(Me.ClientSize.Width, Math.Max(Me.ClientSize.Height, Label2.Bottom + 2))
         ComboBox1.SelectedIndex = 0
         ComboBox2.SelectedIndex = 0
         ComboBox3.SelectedIndex = 0
