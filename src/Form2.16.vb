@@ -121,8 +121,8 @@ Partial Public Class Form2
                         Else pbp.Text = assistor1 & " passes to " & attacker & ", who is tackled HARD by " & defender & "! " & _
                     "There's the whistle, and " & defender & " will be booked for the dangerous play!" : IDKaction = True
                     ' Matchsummary lines are clock text, tab, space, narration.
-                    cardtime() : Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text) _
-                    : Matchsummary.Refresh() : shooth.Visible = False : shootv.Visible = False : clockrun = False _
+                    Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text) _
+                    : Matchsummary.Refresh() : cardtime() : shooth.Visible = False : shootv.Visible = False : clockrun = False _
                 : refstoppage = refstoppage + 1 : assistor1 = attacker
                 ElseIf (attacker = " " Or attacker = "") And (defender = "" Or defender = " ") Then
                     pbp.Text = assistor1 & " races it up alone " & attacker & "..." : clockrun = True : FACrollaction = True
@@ -555,7 +555,7 @@ Partial Public Class Form2
                         : hyellowsb.Text = hyellows.ToString : hyellowsb.Refresh() : balltovis()
                 ' "-" in assistor1 is the same marker the passer rolls treat as "no eligible
                 ' player", so no passer is carried into the next play.
-                cardtime() : DKaction = True : shooth.Visible = False : shootv.Visible = False : assistor1 = "-" : Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text) : Matchsummary.Refresh()
+                DKaction = True : shooth.Visible = False : shootv.Visible = False : assistor1 = "-" : Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text) : Matchsummary.Refresh() : cardtime()
             Case 28 To 29 'ambiguous foul--no one wants to deal with it
                 soundshortwhistle()
                 ' Both players are penalised. The zone steps back one and the attacking side keeps

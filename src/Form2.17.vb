@@ -114,9 +114,6 @@ Partial Public Class Form2
                     vfoulssb.Refresh()
 
                 End If
-                ' Called only after the carded slots and yellow counts above have been written for
-                ' this incident.
-                Call cardtime()
                 DKaction = True
                 shooth.Visible = False
                 shootv.Visible = False
@@ -126,6 +123,9 @@ Partial Public Class Form2
                 clockrun = False
                 Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text)
                 Matchsummary.Refresh()
+                ' Called only after the carded slots and yellow counts above have been written for
+                ' this incident.
+                Call cardtime()
             Case 5 To 7
                 soundlongwhistle()
                 ' The commentary is set before any count changes, so it is what the log line at

@@ -89,8 +89,9 @@ Partial Public Class Form2
         Else
             V_CONTROL.Text = "HUMAN"
             NEXTBUTTON.Enabled = True
-            ' A shot is offered only in zones 6–8 and never during penalty phases, HT, FT or PK.
-            If (zone = 6 Or zone = 7 Or zone = 8) And pkpre0 = False And pKpre1 = False And PKpost = False And time.Text <> "HT" And time.Text <> "FT" And time.Text <> "PK" Then
+            ' A shot is offered, as clockmotion offers it, only with the ball in live play, to the
+            ' side that has it in zones 6–8, and never during penalty phases, HT, FT or PK.
+            If FACrollaction And vpossession And (zone = 6 Or zone = 7 Or zone = 8) And pkpre0 = False And pKpre1 = False And PKpost = False And time.Text <> "HT" And time.Text <> "FT" And time.Text <> "PK" Then
                 shootv.Visible = True
                 If zone = 8 Then
                     NEXTBUTTON.Enabled = False
@@ -118,7 +119,7 @@ Partial Public Class Form2
         Else
             H_CONTROL.Text = "HUMAN"
             NEXTBUTTON.Enabled = True
-            If (zone = 1 Or zone = 2 Or zone = 3) And pkpre0 = False And pKpre1 = False And PKpost = False And time.Text <> "HT" And time.Text <> "FT" And time.Text <> "PK" Then
+            If FACrollaction And Not vpossession And (zone = 1 Or zone = 2 Or zone = 3) And pkpre0 = False And pKpre1 = False And PKpost = False And time.Text <> "HT" And time.Text <> "FT" And time.Text <> "PK" Then
                 shooth.Visible = True
                 If zone = 1 Then
                     NEXTBUTTON.Enabled = False

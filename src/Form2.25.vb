@@ -13,10 +13,19 @@ Partial Public Class Form2
     Private Sub playsound(ByVal sound As System.IO.Stream)
         If Button1.Text <> "SOUND [ON]" Then Exit Sub
         Try
+            stopsound()
             soundplayer = New System.Media.SoundPlayer(sound)
             soundplayer.Play()
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Stops the sound playing now, before the next one and when the match window goes, so that
+    ''' no player is left running (under Mono each one keeps a thread busy until it is stopped).
+    ''' </summary>
+    Private Sub stopsound() Handles Me.Disposed
+        If soundplayer IsNot Nothing Then soundplayer.Stop()
     End Sub
 
     Friend Sub soundshortwhistle()

@@ -205,7 +205,7 @@ Partial Public Class Form2
             clockrun = False
             NEXTBUTTON.Enabled = False
             shooth_Click(Nothing, Nothing)
-        ElseIf END_PERIOD And Not shotaction Then
+        ElseIf END_PERIOD And Not shotaction And Not Goldengoaled Then
             END_PERIOD = False
             Label2.Visible = False
             ' refstoppage starts again at 1 for the next period.
@@ -640,6 +640,7 @@ Partial Public Class Form2
                             shootv.Visible = False
                             DKaction = False
                             IDKaction = False
+                            FACrollaction = False : cornerkickpostaction = False : corneraction = False : shotaction = False : goalkickpost = False : goalkickaction = False : savekick = False : throwin = False
                             ' The second half of the pair reverses the first. vballinsecondhalf
                             ' now gives vpossession False, so the restart branch hands the
                             ' kick-off to the visitors.
@@ -726,6 +727,7 @@ Partial Public Class Form2
                             shootv.Visible = False
                             DKaction = False
                             IDKaction = False
+                            FACrollaction = False : cornerkickpostaction = False : corneraction = False : shotaction = False : goalkickpost = False : goalkickaction = False : savekick = False : throwin = False
                             time.Text = timer & "'"
                             ' Level after a pair: indexes 0, 2, 5 and 8 end in a draw, 3, 6 and 9
                             ' start another pair, and 4, 7 and 10 go to penalties. Index 1 goes to

@@ -10,6 +10,8 @@ Partial Public Class Form2
         ' These values are not local, so they are reset here before the rest of the load reads or
         ' displays anything.
         gameover = False
+        Goldengoal = False
+        Goldengoaled = False
         winner = ""
         zone = 4.5
         timer = 0
@@ -17,6 +19,8 @@ Partial Public Class Form2
         ' screen is still half built. System.Windows.Forms.Timer rejects an Interval below 1, so
         ' speeed must be at least 1.
         Timer1.Enabled = False
+        ' The speed button opens at "SPEED [100%]", so auto roll opens at that speed too.
+        speeed = 4000
         Timer1.Interval = speeed
         ' The comparison is exact and case-sensitive. Any menu text other than "SOUND ON",
         ' including a lower-case variant, shows the button as OFF.

@@ -19,12 +19,21 @@ Public Class MatchTests
                    vscore = 2
                    Module1.timer = 50
                    clockrun = True
+                   Goldengoal = True
+                   Goldengoaled = True
+                   game.Button4.PerformClick()
                    game.Button2.PerformClick()
                    Assert.True(game.IsDisposed)
                    Assert.True(GoalProSoccer.My.MyProject.Forms.Intro.Visible)
                    Assert.Equal(0, vscore)
                    Assert.Equal(0, Module1.timer)
                    Assert.False(clockrun)
+                   ' What the last match left is reset when the next one opens.
+                   game = Ui.StartMatch()
+                   Assert.False(Goldengoal)
+                   Assert.False(Goldengoaled)
+                   Assert.Equal("SPEED [100%]", game.Button4.Text)
+                   Assert.Equal(4000, game.Timer1.Interval)
                End Sub)
     End Sub
 

@@ -130,6 +130,27 @@ Public Class PlayEngineTests
     End Sub
 
     <Fact>
+    Sub GoldenGoalInTheStepThatEndsAnExtraTimeHalfEndsTheMatch()
+        Ui.Run(Sub()
+                   Dim game = CpuMatch(6)
+                   ' The step that counted out the stoppage of the first extra-time half also
+                   ' held the goal.
+                   startplay = False
+                   FACrollaction = False
+                   Module1.timer = 105
+                   game.time.Text = "105'"
+                   vscore = 2
+                   hscore = 1
+                   Goldengoal = True
+                   Goldengoaled = True
+                   END_PERIOD = True
+                   game.NEXTBUTTON.PerformClick()
+                   Assert.Equal("FT", game.time.Text)
+                   Assert.StartsWith("That'll do it!", game.pbp.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub ThirtyMinuteHalvesAndExtraTimeStopAtTheirEnds()
         Ui.Run(Sub()
                    Dice = New Random(4)

@@ -1,11 +1,13 @@
 Public Class ShootoutTests
     ''' <summary>
-    ''' Starts a match with penalties chosen for a tie, then sets the state the full-time branch of
-    ''' NEXTBUTTON_Click expects at 90' with the score level, as if the 90 minutes had been played.
+    ''' Starts a match with a tiebreak that ends in penalties (index 1 of the menu's extra time
+    ''' list, "Penalty Kicks", unless another is given), then sets the state the period-end branch
+    ''' of NEXTBUTTON_Click expects at the minute given (90' unless another) with the score level,
+    ''' as if the match had been played up to it.
     ''' </summary>
-    Private Function LevelAtFullTime(ByVal vcontrol As Integer, ByVal hcontrol As Integer) As GoalProSoccer.Form2
+    Private Function LevelAtFullTime(ByVal vcontrol As Integer, ByVal hcontrol As Integer, Optional ByVal tiebreak As Integer = 1, Optional ByVal minute As Integer = 90) As GoalProSoccer.Form2
         Dim game = Ui.StartMatch(Sub(menu)
-                                     menu.ComboBox2.SelectedIndex = 1
+                                     menu.ComboBox2.SelectedIndex = tiebreak
                                      menu.vcontrol.SelectedIndex = vcontrol
                                      menu.hcontrol.SelectedIndex = hcontrol
                                  End Sub)
@@ -25,8 +27,8 @@ Public Class ShootoutTests
         pkshootoutredux = False
         vscore = 1
         hscore = 1
-        timer = 90
-        game.time.Text = "90'"
+        timer = minute
+        game.time.Text = minute & "'"
         END_PERIOD = True
         Return game
     End Function
@@ -55,10 +57,12 @@ Public Class ShootoutTests
     End Sub
 
     <Fact>
-    Sub LevelMatchGoesToPenaltiesAndEndsWithAWinner()
+    Sub LevelAfterExtraTimeGoesToPenaltiesAndEndsWithAWinner()
         Ui.Run(Sub()
                    Dice = New Random(5)
-                   Dim game = LevelAtFullTime(1, 1)
+                   ' ":30, then PKs", level at 120', with the ball left in play by the last step.
+                   Dim game = LevelAtFullTime(1, 1, 4, 120)
+                   FACrollaction = True
                    game.NEXTBUTTON.PerformClick()
                    Assert.Contains("headed to penalty kicks", game.pbp.Text)
                    game.NEXTBUTTON.PerformClick()
