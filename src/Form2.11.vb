@@ -335,7 +335,7 @@ Partial Public Class Form2
                         ElseIf kind = 3 Then
                             pbp.Text = assistor & " has field to spare!  Near midfield... Across midfield, no defender..."
                         ElseIf kind = 4 Then
-                            pbp.Text = assistor & " cuts to the outside at midfield... back to the middle in the " & poss & "end..."
+                            pbp.Text = assistor & " cuts to the outside at midfield... back to the middle in the " & poss & " end..."
                         ElseIf kind = 5 Then
                             pbp.Text = assistor & " fights through a defender and races unmarked across midfield..."
                         End If
@@ -593,7 +593,7 @@ Partial Public Class Form2
                         ElseIf kind = 3 Then
                             pbp.Text = assistor & " jostles with " & defender & " but keeps moving!...  Near midfield... Across midfield..."
                         ElseIf kind = 4 Then
-                            pbp.Text = assistor & " cuts to the outside against " & defender & " at midfield... back to the middle in the " & poss & "end..."
+                            pbp.Text = assistor & " cuts to the outside against " & defender & " at midfield... back to the middle in the " & poss & " end..."
                         ElseIf kind = 5 Then
                             pbp.Text = assistor & " fights through " & defender & " and races across midfield..."
                         End If
