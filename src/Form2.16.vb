@@ -587,7 +587,6 @@ Partial Public Class Form2
                         ' the managers.
                         refstoppage = refstoppage + 1
                     End If
-                    hfouls = hfouls + 1 : hfoulssb.Text = hfouls.ToString : hfoulssb.Refresh() : vfouls = vfouls + 1 : vfoulssb.Text = vfouls.ToString : vfoulssb.Refresh()
                     balltohom() : assistor1 = defender
                 ElseIf vpossession = True And zone < 5 Then
                     If presult = 30 Then
@@ -596,7 +595,6 @@ Partial Public Class Form2
                         pbp.Text = assistor1 & " passes to " & attacker & ", who fights with " & defender & ", they both go down! A whistle!... The referee is stopping play, and warning both managers about this rough play... " & atk & " ball..."
                         refstoppage = refstoppage + 1
                     End If
-                    hfouls = hfouls + 1 : hfoulssb.Text = hfouls.ToString : hfoulssb.Refresh() : vfouls = vfouls + 1 : vfoulssb.Text = vfouls.ToString : vfoulssb.Refresh()
                     assistor1 = attacker
                 ElseIf vpossession = False And zone < 5 Then
                     If presult = 30 Then
@@ -606,7 +604,6 @@ Partial Public Class Form2
                         refstoppage = refstoppage + 1
                     End If
                     balltovis() : assistor1 = defender
-                    hfouls = hfouls + 1 : hfoulssb.Text = hfouls.ToString : hfoulssb.Refresh() : vfouls = vfouls + 1 : vfoulssb.Text = vfouls.ToString : vfoulssb.Refresh()
                 ElseIf vpossession = False And zone > 4 Then
                     If presult = 30 Then
                         pbp.Text = assistor1 & " passes to " & attacker & ", who is tangled with " & defender & ", they both go down! There's a whistle! They're still fighting! The ref splits them up... " & atk & " ball."
@@ -618,7 +615,6 @@ Partial Public Class Form2
                 End If
                 ' In every branch the clock stops and the restart is an indirect kick.
                 pbp.Refresh()
-                hfouls = hfouls + 1 : hfoulssb.Text = hfouls.ToString : hfoulssb.Refresh() : vfouls = vfouls + 1 : vfoulssb.Text = vfouls.ToString : vfoulssb.Refresh()
                 IDKaction = True : clockrun = False : shooth.Visible = False : shootv.Visible = False
                 Matchsummary.AppendText(Environment.NewLine & time.Text & Chr(9) & " " & pbp.Text) : Matchsummary.Refresh()
             Case 32 ' defended ball dropped--BALL IN FROM THE CROWD
