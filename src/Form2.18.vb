@@ -965,12 +965,12 @@ Partial Public Class Form2
                 ' bk holds what pbp shows now: either a visitor send-off message from just above,
                 ' or text left over from before this call.
                 Dim bk As String = pbp.Text
-                ' pbp.Text must hold at least 9 characters here, or Substring throws
-                ' ArgumentOutOfRangeException. The text may come from the visitor blocks just
+                ' pbp.Text may hold fewer than 9 characters here, and such text simply does not
+                ' match. The text may come from the visitor blocks just
                 ' above or may be left over from before this call. Testing for "Just like" ties
                 ' this check to the wording of the visitor send-off message, so changing that
                 ' wording changes what this check finds.
-                If bk.Substring(0, 9) = "Just like" Then
+                If bk.StartsWith("Just like", StringComparison.Ordinal) Then
                     NEXTBUTTON.Enabled = False
                 End If
                 ' In this branch the home side is handled after the visitor side. If both players
