@@ -10,8 +10,8 @@ Partial Public Class Form2
         ' with "-", meaning every listed shooter is marked as used.
         If Visitorstarters(1, 0).Value.substring(0, 1) = "-" And Visitorstarters(1, 1).Value.substring(0, 1) = "-" And Visitorstarters(1, 2).Value.substring(0, 1) = "-" And Visitorstarters(1, 3).Value.substring(0, 1) = "-" And Visitorstarters(1, 4).Value.substring(0, 1) = "-" And Visitorstarters(1, 5).Value.substring(0, 1) = "-" And Visitorstarters(1, 6).Value.substring(0, 1) = "-" And Visitorstarters(1, 7).Value.substring(0, 1) = "-" And Visitorstarters(1, 8).Value.substring(0, 1) = "-" And Visitorstarters(1, 9).Value.substring(0, 1) = "-" And Visitorstarters(1, 10).Value.substring(0, 1) = "-" Then
             Dim b As Integer = 0
-            ' b takes the values 0 through 9 and the loop stops when it reaches 10.
-            Do Until b = 10
+            ' b takes the values 0 through 10 and the loop stops when it reaches 11.
+            Do Until b = 11
                 ' Rows whose column 3 is "R" or "YR", or starts with "-", keep their "-" mark and
                 ' stay out of the next pass. Every other row gets its name restored.
                 If Visitorstarters(3, b).Value <> "R" And Not Visitorstarters(3, b).Value.StartsWith("-") And Visitorstarters(3, b).Value <> "YR" Then
@@ -32,7 +32,7 @@ Partial Public Class Form2
         ' name cells must be non-empty.
         If homestarters(1, 0).Value.substring(0, 1) = "-" And homestarters(1, 1).Value.substring(0, 1) = "-" And homestarters(1, 2).Value.substring(0, 1) = "-" And homestarters(1, 3).Value.substring(0, 1) = "-" And homestarters(1, 4).Value.substring(0, 1) = "-" And homestarters(1, 5).Value.substring(0, 1) = "-" And homestarters(1, 6).Value.substring(0, 1) = "-" And homestarters(1, 7).Value.substring(0, 1) = "-" And homestarters(1, 8).Value.substring(0, 1) = "-" And homestarters(1, 9).Value.substring(0, 1) = "-" And homestarters(1, 10).Value.substring(0, 1) = "-" Then
             Dim b As Integer = 0
-            Do Until b = 10
+            Do Until b = 11
                 ' Here column 3 is compared as a whole value. A row keeps its mark only when that
                 ' value is exactly "R", "-" or "YR".
                 If homestarters(3, b).Value <> "R" And homestarters(3, b).Value <> "-" And homestarters(3, b).Value <> "YR" Then
