@@ -21,8 +21,8 @@ Partial Public Class Form2
         If dlg.ShowDialog() <> DialogResult.OK Then
             Exit Sub
         End If
+        Dim SW As StreamWriter = Nothing
         Try
-            Dim SW As StreamWriter
             ' This StreamWriter constructor replaces an existing file rather than appending. The
             ' save dialog has already asked the user about overwriting.
             SW = New System.IO.StreamWriter(dlg.FileName)
@@ -464,7 +464,11 @@ Partial Public Class Form2
             SW.WriteLine("GOALS" & vbTab & "CARDS")
             ' The home keeper line takes homestarters row 0, index 1, with the same five-space
             ' goals and cards fields.
-            SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters(1, 0).Value.ToString & " (GK)")
+            If homestarters(1, 0).Value.substring(0, 1) = "-" Then
+                SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters(1, 0).Value.Remove(0, 1).ToString & " (GK)")
+            Else
+                SW.WriteLine("     " & vbTab & "     " & vbTab & homestarters(1, 0).Value.ToString & " (GK)")
+            End If
 
             ' Home starter rows 1 to 10 follow the visitor rules: "-" is stripped from the cards
             ' and index-1 cells, and goals are written as stored. The padding pass above has
@@ -707,7 +711,9 @@ Partial Public Class Form2
             ' it runs, the file on disk may be incomplete.
             SW.Close()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, dlg.Title)
+        Finally
+            If SW IsNot Nothing Then SW.Close()
         End Try
 
     End Sub
