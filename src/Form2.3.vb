@@ -254,9 +254,9 @@ Partial Public Class Form2
 
             Else
                 sounddoublewhistle()
-                ' Minute 90 or 60 ends normal time. Every other period end comes from extra time
-                ' and goes to the Else below.
-                If timer = 90 Or timer = 60 Then
+                ' Minute 90, or 60 in the shorter match, ends normal time. Every other period end
+                ' comes from extra time and goes to the Else below.
+                If (timer = 90 And Intro.ComboBox1.SelectedIndex <> 1) Or timer = 60 Then
                     NEXTBUTTON.Enabled = False
                     shooth.Visible = False
                     shootv.Visible = False
@@ -578,7 +578,7 @@ Partial Public Class Form2
                     ' extra-time pair. Index 1 starts at 75 (60 + 15) and index 0 at 105 (90 +
                     ' 15). Any other period end after normal time goes to the Else as the end of a
                     ' pair. In a 90-minute match, 105 is the break and 120 ends the pair.
-                    If (Intro.ComboBox1.SelectedIndex = 1 And (timer = 75 Or timer = 105 Or timer = 135 Or timer = 165 Or timer = 195 Or timer = 225 Or timer = 255 Or timer = 285 Or timer = 315 Or timer = 345 Or timer = 375 Or timer = 405 Or timer = 435 Or timer = 465 Or timer = 495)) Or (Intro.ComboBox1.SelectedIndex = 0 And (timer = 105 Or timer = 135 Or timer = 165 Or timer = 195 Or timer = 225 Or timer = 255 Or timer = 285 Or timer = 315 Or timer = 345 Or timer = 375 Or timer = 405 Or timer = 435 Or timer = 465 Or timer = 505 Or timer = 535)) Then
+                    If (Intro.ComboBox1.SelectedIndex = 1 And (timer = 75 Or timer = 105 Or timer = 135 Or timer = 165 Or timer = 195 Or timer = 225 Or timer = 255 Or timer = 285 Or timer = 315 Or timer = 345 Or timer = 375 Or timer = 405 Or timer = 435 Or timer = 465 Or timer = 495)) Or (Intro.ComboBox1.SelectedIndex = 0 And (timer = 105 Or timer = 135 Or timer = 165 Or timer = 195 Or timer = 225 Or timer = 255 Or timer = 285 Or timer = 315 Or timer = 345 Or timer = 375 Or timer = 405 Or timer = 435 Or timer = 465 Or timer = 495 Or timer = 525)) Then
                         'FT if there's a winner, OVERTIME if still TIED
                         If vscore <> hscore And (Intro.ComboBox2.SelectedIndex = 8 Or Intro.ComboBox2.SelectedIndex = 9 Or Intro.ComboBox2.SelectedIndex = 10) Then
                             NEXTBUTTON.Enabled = False
