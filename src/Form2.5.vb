@@ -151,7 +151,7 @@ Partial Public Class Form2
         Dim defenderID As Integer
         
         'Check if no assistor1 has been selected yet
-        If assistor1 = "-" Then
+        If assistor1.Substring(0, 1) = "-" Then
             If vpossession = True Then
                 Do While assistor1.Substring(0, 1) = "-"
                     assistor = Dice.Next(1, 11)
