@@ -442,7 +442,7 @@ Public Class Intro
         ' alone. Neither can be swapped in, so no scratched player reaches the starters through
         ' this form.
         Dim tmp As String = homebench.Rows(bnchloc).Cells(1).Value
-        Dim myStringPart As String = tmp.Substring(0, 1)
+        Dim myStringPart As String = Mid(tmp, 1, 1)
 
         ' get player names and positions from cursor locations in both
 
@@ -493,7 +493,7 @@ Public Class Intro
         Dim Playername, Fullname, StrVehInit As String
         Playername = homebench.Rows(bnchloc).Cells(1).Value
         Fullname = homebench.Rows(bnchloc).Cells(1).Value
-        StrVehInit = Fullname.Substring(0, 1)
+        StrVehInit = Mid(Fullname, 1, 1)
         If StrVehInit = " " Or StrVehInit = "" Or StrVehInit = "-" Then
             ' The leading-space case falls through untouched, so such a row can't be scratched.
             If StrVehInit = "-" Then
@@ -895,7 +895,7 @@ Public Class Intro
         Dim vnchloc As Integer = visitorbench.CurrentRow.Index
 
         Dim tmp As String = visitorbench.Rows(vnchloc).Cells(1).Value
-        Dim myStringPart As String = tmp.Substring(0, 1)
+        Dim myStringPart As String = Mid(tmp, 1, 1)
 
         ' get player names and positions from cursor locations in both
 
@@ -940,7 +940,7 @@ Public Class Intro
         Dim Playername, Fullname, StrVehInit As String
         Playername = visitorbench.Rows(bnchloc).Cells(1).Value
         Fullname = visitorbench.Rows(bnchloc).Cells(1).Value
-        StrVehInit = Fullname.Substring(0, 1)
+        StrVehInit = Mid(Fullname, 1, 1)
         If StrVehInit = " " Or StrVehInit = "" Or StrVehInit = "-" Then
             If StrVehInit = "-" Then
                 Fullname = Fullname.Remove(0, 1)
