@@ -3,12 +3,14 @@ Public Class MatchTests
     Sub BoxScoreIsSavedAsText()
         Ui.Run(Sub()
                    Dim game = Ui.StartMatch()
+                   ' The home keeper has taken a shoot-out kick, which marks his name.
+                   game.homestarters(1, 0).Value = "-Tom Keeper"
                    Dim saved = Path.Combine(Path.GetTempPath(), "boxscore-test.txt")
                    File.Delete(saved)
                    Ui.ChooseFile(saved, game.Button5)
                    Dim lines = File.ReadAllLines(saved)
                    Assert.Equal("Rovers @ Harbour United   (Quay Park)", lines(0))
-                   Assert.Contains(lines, Function(l) l.Contains("Tom Keeper"))
+                   Assert.Contains("     " & vbTab & "     " & vbTab & "Tom Keeper (GK)", lines)
                End Sub)
     End Sub
 

@@ -53,6 +53,14 @@ Public Class MenuTests
                    menu.visitorbench.CurrentCell = menu.visitorbench.Rows(0).Cells(1)
                    Raise(menu, "visitorbench_CellDoubleClick", menu.visitorbench, New DataGridViewCellEventArgs(1, 0))
                    Assert.Equal("-Cy Spare", menu.visitorbench.Rows(0).Cells(1).Value)
+                   ' A bench row whose name field the team file left empty can neither be
+                   ' scratched nor come on.
+                   menu.homebench.Rows(2).Cells(1).Value = ""
+                   menu.homebench.CurrentCell = menu.homebench.Rows(2).Cells(1)
+                   Raise(menu, "homebench_CellDoubleClick", menu.homebench, New DataGridViewCellEventArgs(1, 2))
+                   menu.Button4.PerformClick()
+                   Assert.Equal("", menu.homebench.Rows(2).Cells(1).Value)
+                   Assert.Equal("Eli Pass", menu.homestarters.Rows(5).Cells(1).Value)
                End Sub)
     End Sub
 

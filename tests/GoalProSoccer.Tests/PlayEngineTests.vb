@@ -30,6 +30,16 @@ Public Class PlayEngineTests
         Return total
     End Function
 
+    ''' <summary>A Random that gives the values queued in it first, then its own.</summary>
+    Private Class QueuedDice
+        Inherits Random
+        Public ReadOnly Queued As New Queue(Of Integer)
+        Public Overrides Function [Next](ByVal minValue As Integer, ByVal maxValue As Integer) As Integer
+            If Queued.Count > 0 Then Return Queued.Dequeue()
+            Return MyBase.Next(minValue, maxValue)
+        End Function
+    End Class
+
     Private Function OwnGoalsFor(ByVal game As Form2, ByVal tag As String) As Integer
         Dim total As Integer = 0
         For Each line In game.scoringsummary.Lines
@@ -208,6 +218,30 @@ Public Class PlayEngineTests
                    FACrollaction = False
                    shotaction = False
                    clockrun = False
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub FightForTheBallIsOneFoulForEachSide()
+        Ui.Run(Sub()
+                   Dim game = CpuMatch(1)
+                   Dim rolls As New QueuedDice
+                   ' pcomplete 50, then presult 30: the fight for the ball.
+                   rolls.Queued.Enqueue(50)
+                   rolls.Queued.Enqueue(30)
+                   Dice = rolls
+                   vpossession = True
+                   zone = 5
+                   assistor1 = game.Visitorstarters(1, 2).Value
+                   attacker = ""
+                   defender = ""
+                   vfouls = 0
+                   hfouls = 0
+                   game.pass1waction()
+                   Assert.Contains(", they both go down!", game.pbp.Text)
+                   Assert.Equal(1, vfouls)
+                   Assert.Equal(1, hfouls)
+                   Assert.Equal("1", game.hfoulssb.Text)
                End Sub)
     End Sub
 

@@ -3,10 +3,11 @@ Public Class ShootoutTests
     ''' Starts a match with a tiebreak that ends in penalties (index 1 of the menu's extra time
     ''' list, "Penalty Kicks", unless another is given), then sets the state the period-end branch
     ''' of NEXTBUTTON_Click expects at the minute given (90' unless another) with the score level,
-    ''' as if the match had been played up to it.
+    ''' as if the match had been played up to it, in halves of 45 minutes unless index 1 (30) is given.
     ''' </summary>
-    Private Function LevelAtFullTime(ByVal vcontrol As Integer, ByVal hcontrol As Integer, Optional ByVal tiebreak As Integer = 1, Optional ByVal minute As Integer = 90) As GoalProSoccer.Form2
+    Private Function LevelAtFullTime(ByVal vcontrol As Integer, ByVal hcontrol As Integer, Optional ByVal tiebreak As Integer = 1, Optional ByVal minute As Integer = 90, Optional ByVal halves As Integer = 0) As GoalProSoccer.Form2
         Dim game = Ui.StartMatch(Sub(menu)
+                                     menu.ComboBox1.SelectedIndex = halves
                                      menu.ComboBox2.SelectedIndex = tiebreak
                                      menu.vcontrol.SelectedIndex = vcontrol
                                      menu.hcontrol.SelectedIndex = hcontrol
@@ -56,12 +57,15 @@ Public Class ShootoutTests
         Next
     End Sub
 
-    <Fact>
-    Sub LevelAfterExtraTimeGoesToPenaltiesAndEndsWithAWinner()
+    <Theory>
+    <InlineData(0, 120)>
+    <InlineData(1, 90)>
+    Sub LevelAfterExtraTimeGoesToPenaltiesAndEndsWithAWinner(ByVal halves As Integer, ByVal minute As Integer)
         Ui.Run(Sub()
                    Dice = New Random(5)
-                   ' ":30, then PKs", level at 120', with the ball left in play by the last step.
-                   Dim game = LevelAtFullTime(1, 1, 4, 120)
+                   ' ":30, then PKs", level at the end of extra time, with the ball left in play by
+                   ' the last step.
+                   Dim game = LevelAtFullTime(1, 1, 4, minute, halves)
                    FACrollaction = True
                    game.NEXTBUTTON.PerformClick()
                    Assert.Contains("headed to penalty kicks", game.pbp.Text)
@@ -132,10 +136,20 @@ Public Class ShootoutTests
     <Fact>
     Sub ShootoutLongerThanTheShootersLeftBringsThemBack()
         ' Four visitors are sent off, so each side has seven to shoot. Seeds are tried in order
-        ' until a shootout outlasts them, and that one must still end with a winner.
+        ' until a shootout outlasts them, and that one must still end with a winner. First, once
+        ' all eleven of a side have shot, all eleven come back.
         Ui.Run(Sub()
+                   Dim game = LevelAtFullTime(1, 1)
+                   For Each grid In {game.Visitorstarters, game.homestarters}
+                       For b = 0 To 10
+                           grid(1, b).Value = "-" & grid(1, b).Value
+                       Next
+                   Next
+                   pkround = 12
+                   game.PKPREACTION()
+                   Assert.Equal(11, LeftToShoot(game.Visitorstarters))
+                   Assert.Equal(11, LeftToShoot(game.homestarters))
                    Dim seed As Integer = 0
-                   Dim game As GoalProSoccer.Form2
                    Do
                        seed += 1
                        Assert.True(seed < 100)
