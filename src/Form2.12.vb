@@ -350,7 +350,7 @@ Partial Public Class Form2
                             Case 3
                                 pbp.Text = assistor & " has field to spare! Still running! Near midfield... Across midfield! No defender!..."
                             Case 4
-                                pbp.Text = assistor & " cuts to the outside, now races up! To midfield... now back to the middle in the " & teamlose & "end!..."
+                                pbp.Text = assistor & " cuts to the outside, now races up! To midfield... now back to the middle in the " & teamlose & " end!..."
                             Case 5
                                 pbp.Text = assistor & " fights through a defender and breaks free!  Still coming! Unmarked across midfield!..."
                         End Select
@@ -576,7 +576,7 @@ Partial Public Class Form2
                             Case 3
                                 pbp.Text = assistor & " jostles with " & defender & " but keeps moving!... Now breaking free!...  Near midfield... Across midfield..."
                             Case 4
-                                pbp.Text = assistor & " cuts to the outside against " & defender & "... rushing to midfield... back to the middle in the " & teamlose & "end!..."
+                                pbp.Text = assistor & " cuts to the outside against " & defender & "... rushing to midfield... back to the middle in the " & teamlose & " end!..."
                             Case 5
                                 pbp.Text = assistor & " takes a big run... fights through " & defender & " and heads to midfield!... past the center stripe!..."
                         End Select
