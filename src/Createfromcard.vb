@@ -305,7 +305,7 @@ Partial Public Class Createfromcard
         Else
             levelline = "Level 6: amateur, youth or local football, the lowest level."
         End If
-        ' Form2.7.vb shifts defence toward the team from the higher level (the lower number), by
+        ' Form2.DefenseCalc.vb shifts defence toward the team from the higher level (the lower number), by
         ' more the further apart the two levels are.
         levelinfo.Text = levelline & " When two teams from different levels meet, the team from the higher level (lower number) is harder to score against, the more so the further apart the levels are."
     End Sub

@@ -5,7 +5,7 @@
 Public Class CpuTests
     Implements IDisposable
 
-    ' Marks a starter injured as the injury code in Form2.17.vb does.
+    ' Marks a starter injured as the injury code in Form2.Unusual.vb does.
     Private Shared Sub Injure(ByVal grid As DataGridView, ByVal row As Integer)
         grid(3, row).Value = "-" & grid(3, row).Value
         grid(1, row).Value = "-" & grid(1, row).Value
