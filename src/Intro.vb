@@ -430,8 +430,8 @@ Public Class Intro
     ''' columns.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim hstpos, bnchrate, bnchplayer As String
-        Dim hstname, bnchname As String
+        Dim hstplayer, bnchrate, bnchplayer As String
+        Dim hstpos, bnchpos As String
         Dim hstrate As String
         ' Both grids use FullRowSelect with MultiSelect off, so each CurrentRow is the single row
         ' the user picked.
@@ -441,12 +441,11 @@ Public Class Intro
         ' A bench name starting with "-" is scratched, and one starting with a space is left
         ' alone. Neither can be swapped in, so no scratched player reaches the starters through
         ' this form.
-        Dim tmp As String = homebench.Rows(bnchloc).Cells(1).Value
-        Dim myStringPart As String = Mid(tmp, 1, 1)
+        Dim initial As String = Mid(homebench.Rows(bnchloc).Cells(1).Value, 1, 1)
 
         ' get player names and positions from cursor locations in both
 
-        If myStringPart = " " Or myStringPart = "" Or myStringPart = "-" Then
+        If initial = " " Or initial = "" Or initial = "-" Then
             Exit Sub
 
         End If
@@ -460,23 +459,21 @@ Public Class Intro
         Else
 
 
-            ' hstname holds column 0 (POS) and hstpos holds column 1 (the player). The same
-            ' applies to bnchname and bnchplayer.
-            hstname = homestarters.Rows(hstloc).Cells(0).Value
-            hstpos = homestarters.Rows(hstloc).Cells(1).Value
+            hstpos = homestarters.Rows(hstloc).Cells(0).Value
+            hstplayer = homestarters.Rows(hstloc).Cells(1).Value
             hstrate = homestarters.Rows(hstloc).Cells(2).Value
             bnchplayer = homebench.Rows(bnchloc).Cells(1).Value
             bnchrate = homebench.Rows(bnchloc).Cells(2).Value
-            bnchname = homebench.Rows(bnchloc).Cells(0).Value
+            bnchpos = homebench.Rows(bnchloc).Cells(0).Value
             'swap starter and reserve 
 
             homestarters.Rows(hstloc).Cells(1).Value = bnchplayer
             ' Only values move. Cell styles stay with their rows, so colours and fonts are
             ' unchanged by a swap.
             homestarters.Rows(hstloc).Cells(2).Value = bnchrate
-            homestarters.Rows(hstloc).Cells(0).Value = bnchname
-            homebench.Rows(bnchloc).Cells(0).Value = hstname
-            homebench.Rows(bnchloc).Cells(1).Value = hstpos
+            homestarters.Rows(hstloc).Cells(0).Value = bnchpos
+            homebench.Rows(bnchloc).Cells(0).Value = hstpos
+            homebench.Rows(bnchloc).Cells(1).Value = hstplayer
             homebench.Rows(bnchloc).Cells(2).Value = hstrate
         End If
     End Sub
@@ -490,13 +487,13 @@ Public Class Intro
         'this routine allows the appropriate bench player to be scratched by double clicking the cell they are in
         Dim bnchloc As Integer = homebench.CurrentRow.Index
         ' Playername and Fullname both read the player column (cell 1).
-        Dim Playername, Fullname, StrVehInit As String
+        Dim Playername, Fullname, initial As String
         Playername = homebench.Rows(bnchloc).Cells(1).Value
         Fullname = homebench.Rows(bnchloc).Cells(1).Value
-        StrVehInit = Mid(Fullname, 1, 1)
-        If StrVehInit = " " Or StrVehInit = "" Or StrVehInit = "-" Then
+        initial = Mid(Fullname, 1, 1)
+        If initial = " " Or initial = "" Or initial = "-" Then
             ' The leading-space case falls through untouched, so such a row can't be scratched.
-            If StrVehInit = "-" Then
+            If initial = "-" Then
                 Fullname = Fullname.Remove(0, 1)
                 homebench.Rows(bnchloc).Cells(1).Value = Fullname
                 homebench.Rows(bnchloc).Cells(1).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Bold)
@@ -888,18 +885,17 @@ Public Class Intro
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
 
-        Dim vstpos, vnchrate, vnchplayer As String
-        Dim vstname, vnchname As String
+        Dim vstplayer, vnchrate, vnchplayer As String
+        Dim vstpos, vnchpos As String
         Dim vstrate As String
         Dim vstloc As Integer = visitorstarters.CurrentRow.Index
         Dim vnchloc As Integer = visitorbench.CurrentRow.Index
 
-        Dim tmp As String = visitorbench.Rows(vnchloc).Cells(1).Value
-        Dim myStringPart As String = Mid(tmp, 1, 1)
+        Dim initial As String = Mid(visitorbench.Rows(vnchloc).Cells(1).Value, 1, 1)
 
         ' get player names and positions from cursor locations in both
 
-        If myStringPart = " " Or myStringPart = "" Or myStringPart = "-" Then
+        If initial = " " Or initial = "" Or initial = "-" Then
             Exit Sub
 
         End If
@@ -911,20 +907,19 @@ Public Class Intro
         Else
 
 
-            ' vstname holds column 0 (POS) and vstpos holds column 1 (the player).
-            vstname = visitorstarters.Rows(vstloc).Cells(0).Value
-            vstpos = visitorstarters.Rows(vstloc).Cells(1).Value
+            vstpos = visitorstarters.Rows(vstloc).Cells(0).Value
+            vstplayer = visitorstarters.Rows(vstloc).Cells(1).Value
             vstrate = visitorstarters.Rows(vstloc).Cells(2).Value
             vnchplayer = visitorbench.Rows(vnchloc).Cells(1).Value
             vnchrate = visitorbench.Rows(vnchloc).Cells(2).Value
-            vnchname = visitorbench.Rows(vnchloc).Cells(0).Value
+            vnchpos = visitorbench.Rows(vnchloc).Cells(0).Value
             'swap starter and reserve 
 
             visitorstarters.Rows(vstloc).Cells(1).Value = vnchplayer
             visitorstarters.Rows(vstloc).Cells(2).Value = vnchrate
-            visitorstarters.Rows(vstloc).Cells(0).Value = vnchname
-            visitorbench.Rows(vnchloc).Cells(0).Value = vstname
-            visitorbench.Rows(vnchloc).Cells(1).Value = vstpos
+            visitorstarters.Rows(vstloc).Cells(0).Value = vnchpos
+            visitorbench.Rows(vnchloc).Cells(0).Value = vstpos
+            visitorbench.Rows(vnchloc).Cells(1).Value = vstplayer
             visitorbench.Rows(vnchloc).Cells(2).Value = vstrate
         End If
 
@@ -937,12 +932,12 @@ Public Class Intro
     Private Sub visitorbench_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles visitorbench.CellDoubleClick
         'this routine allows the appropriate bench player to be scratched by double clicking the cell they are in
         Dim bnchloc As Integer = visitorbench.CurrentRow.Index
-        Dim Playername, Fullname, StrVehInit As String
+        Dim Playername, Fullname, initial As String
         Playername = visitorbench.Rows(bnchloc).Cells(1).Value
         Fullname = visitorbench.Rows(bnchloc).Cells(1).Value
-        StrVehInit = Mid(Fullname, 1, 1)
-        If StrVehInit = " " Or StrVehInit = "" Or StrVehInit = "-" Then
-            If StrVehInit = "-" Then
+        initial = Mid(Fullname, 1, 1)
+        If initial = " " Or initial = "" Or initial = "-" Then
+            If initial = "-" Then
                 Fullname = Fullname.Remove(0, 1)
                 visitorbench.Rows(bnchloc).Cells(1).Value = Fullname
                 visitorbench.Rows(bnchloc).Cells(1).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Bold)
