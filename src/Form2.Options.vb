@@ -6,29 +6,29 @@ Partial Public Class Form2
         ' exactly. Each click moves to the next setting: 100% → 75% → 25% → MAX → 400% → 200% →
         ' 150% → 100%. Any other text resets to 100%, which is 4000 ms.
         If Button4.Text = "SPEED [100%]" Then
-            speeed = 5000
+            speed = 5000
             Button4.Text = "SPEED [75%]"
         ElseIf Button4.Text = "SPEED [75%]" Then
-            speeed = 6000
+            speed = 6000
             Button4.Text = "SPEED [25%]"
         ElseIf Button4.Text = "SPEED [25%]" Then
-            speeed = 100
+            speed = 100
             Button4.Text = "SPEED [MAX]"
         ElseIf Button4.Text = "SPEED [MAX]" Then
-            speeed = 1000
+            speed = 1000
             Button4.Text = "SPEED [400%]"
         ElseIf Button4.Text = "SPEED [400%]" Then
-            speeed = 2000
+            speed = 2000
             Button4.Text = "SPEED [200%]"
         ElseIf Button4.Text = "SPEED [200%]" Then
-            speeed = 2500
+            speed = 2500
             Button4.Text = "SPEED [150%]"
         Else
-            speeed = 4000
+            speed = 4000
             Button4.Text = "SPEED [100%]"
         End If
         ' Interval is in milliseconds; a smaller value means faster play.
-        Timer1.Interval = speeed
+        Timer1.Interval = speed
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' VB's And evaluates every operand, so pbp.Text must always have at least 12 characters or
@@ -131,8 +131,8 @@ Partial Public Class Form2
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         V_CONTROL.Text = "CPU"
         H_CONTROL.Text = "CPU"
-        speeed = 100
-        Timer1.Interval = speeed
+        speed = 100
+        Timer1.Interval = speed
         Button4.Text = "SPEED [MAX]"
         Button1.Text = "SOUND [OFF]"
         AutorollBox.Checked = True

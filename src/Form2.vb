@@ -17,11 +17,11 @@ Partial Public Class Form2
         timer = 0
         ' The timer is switched off before its interval changes, so no tick can run while the
         ' screen is still half built. System.Windows.Forms.Timer rejects an Interval below 1, so
-        ' speeed must be at least 1.
+        ' speed must be at least 1.
         Timer1.Enabled = False
         ' The speed button opens at "SPEED [100%]", so auto roll opens at that speed too.
-        speeed = 4000
-        Timer1.Interval = speeed
+        speed = 4000
+        Timer1.Interval = speed
         ' The comparison is exact and case-sensitive. Any menu text other than "SOUND ON",
         ' including a lower-case variant, shows the button as OFF.
         If Intro.Menu_Sound.Text = "SOUND ON" Then

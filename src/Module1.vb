@@ -44,7 +44,7 @@ Module Module1
     Friend hshotthinktime As Boolean = False
     Friend vautosubtime As Boolean = False
     Friend hautosubtime As Boolean = False
-    Friend speeed As Integer = 4000
+    Friend speed As Integer = 4000
     Friend END_PERIOD As Boolean = False
     Friend V_SHOT As Boolean = False
     Friend H_SHOT As Boolean = False
