@@ -59,9 +59,7 @@ Public Class Intro
                 Else
                     MsgBox("File Does Not Exist")
                 End If
-                Dim tstring As String
                 Dim tcnt As Integer = 0
-                tstring = contents
                 'separate string into variables off commas
                 hraw = contents.Split(",")
                 For tcnt = 0 To UBound(hraw)
@@ -486,9 +484,7 @@ Public Class Intro
     Private Sub homebench_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles homebench.CellDoubleClick
         'this routine allows the appropriate bench player to be scratched by double clicking the cell they are in
         Dim bnchloc As Integer = homebench.CurrentRow.Index
-        ' Playername and Fullname both read the player column (cell 1).
-        Dim Playername, Fullname, initial As String
-        Playername = homebench.Rows(bnchloc).Cells(1).Value
+        Dim Fullname, initial As String
         Fullname = homebench.Rows(bnchloc).Cells(1).Value
         initial = Mid(Fullname, 1, 1)
         If initial = " " Or initial = "" Or initial = "-" Then
@@ -501,7 +497,7 @@ Public Class Intro
         Else
             ' The "-" prefix is what the substitute handlers test for, so the strikeout font alone
             ' would not block a swap.
-            homebench.Rows(bnchloc).Cells(1).Value = "-" & Playername
+            homebench.Rows(bnchloc).Cells(1).Value = "-" & Fullname
             homebench.Rows(bnchloc).Cells(1).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         End If
     End Sub
@@ -533,13 +529,11 @@ Public Class Intro
                 Else
                     MsgBox("File Does Not Exist")
                 End If
-                Dim tstring As String
                 Dim tcnt As Integer = 0
                 ' Rows are cleared here before the row template is set. That still works, because
                 ' the template only has to be in place before Rows.Add.
                 visitorstarters.Rows.Clear()
                 visitorbench.Rows.Clear()
-                tstring = contents
                 'separate string into variables off commas
                 vraw = contents.Split(",")
                 For tcnt = 0 To UBound(vraw)
@@ -932,8 +926,7 @@ Public Class Intro
     Private Sub visitorbench_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles visitorbench.CellDoubleClick
         'this routine allows the appropriate bench player to be scratched by double clicking the cell they are in
         Dim bnchloc As Integer = visitorbench.CurrentRow.Index
-        Dim Playername, Fullname, initial As String
-        Playername = visitorbench.Rows(bnchloc).Cells(1).Value
+        Dim Fullname, initial As String
         Fullname = visitorbench.Rows(bnchloc).Cells(1).Value
         initial = Mid(Fullname, 1, 1)
         If initial = " " Or initial = "" Or initial = "-" Then
@@ -943,7 +936,7 @@ Public Class Intro
                 visitorbench.Rows(bnchloc).Cells(1).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Bold)
             End If
         Else
-            visitorbench.Rows(bnchloc).Cells(1).Value = "-" & Playername
+            visitorbench.Rows(bnchloc).Cells(1).Value = "-" & Fullname
             visitorbench.Rows(bnchloc).Cells(1).Style.Font = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         End If
     End Sub
@@ -1049,9 +1042,7 @@ Public Class Intro
                 Else
                     MsgBox("File Does Not Exist")
                 End If
-                Dim tstring As String
                 Dim tcnt As Integer = 0
-                tstring = contents
                 'separate string into variables off commas
                 craw = contents.Split(",")
                 For tcnt = 0 To UBound(craw)
