@@ -357,11 +357,18 @@ Partial Public Class Createfromcard
 
         ElseIf player0.Text = " " Or player1.Text = " " Or player2.Text = " " Or player3.Text = " " Or player4.Text = " " Or player5.Text = " " Or player6.Text = " " Or player7.Text = " " Or player8.Text = " " Or player9.Text = " " Or player10.Text = " " Or player11.Text = " " Or player12.Text = " " Or player13.Text = " " Or player14.Text = " " Or player15.Text = " " Or player16.Text = " " Then
             result = MsgBox("Please make sure all player spots are filled.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
+
+        ElseIf (nameforeR.Text <> "" And Not IsNumeric(nameforeR.Text)) Or (nameforeG.Text <> "" And Not IsNumeric(nameforeG.Text)) Or (nameforeB.Text <> "" And Not IsNumeric(nameforeB.Text)) Or (namebackR.Text <> "" And Not IsNumeric(namebackR.Text)) Or (namebackG.Text <> "" And Not IsNumeric(namebackG.Text)) Or (namebackB.Text <> "" And Not IsNumeric(namebackB.Text)) Then
+            result = MsgBox("Please use only numbers for the team name's colours.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
+
+        ' "0" & lets a blank goals or games box through: the STAT code below sets it to "0".
+        ElseIf Not IsNumeric("0" & player1gp.Text) Or Not IsNumeric("0" & player1g.Text) Or Not IsNumeric("0" & player2gp.Text) Or Not IsNumeric("0" & player2g.Text) Or Not IsNumeric("0" & player3gp.Text) Or Not IsNumeric("0" & player3g.Text) Or Not IsNumeric("0" & player4gp.Text) Or Not IsNumeric("0" & player4g.Text) Or Not IsNumeric("0" & player5gp.Text) Or Not IsNumeric("0" & player5g.Text) Or Not IsNumeric("0" & player6gp.Text) Or Not IsNumeric("0" & player6g.Text) Or Not IsNumeric("0" & player7gp.Text) Or Not IsNumeric("0" & player7g.Text) Or Not IsNumeric("0" & player8gp.Text) Or Not IsNumeric("0" & player8g.Text) Or Not IsNumeric("0" & player9gp.Text) Or Not IsNumeric("0" & player9g.Text) Or Not IsNumeric("0" & player10gp.Text) Or Not IsNumeric("0" & player10g.Text) Or Not IsNumeric("0" & player11gp.Text) Or Not IsNumeric("0" & player11g.Text) Or Not IsNumeric("0" & player12gp.Text) Or Not IsNumeric("0" & player12g.Text) Or Not IsNumeric("0" & player13gp.Text) Or Not IsNumeric("0" & player13g.Text) Or Not IsNumeric("0" & player14gp.Text) Or Not IsNumeric("0" & player14g.Text) Or Not IsNumeric("0" & player16gp.Text) Or Not IsNumeric("0" & player16g.Text) Then
+            result = MsgBox("Please use only numbers for goals and games.", MsgBoxStyle.OkOnly, "Goal Pro Soccer!")
         Else
 
             ' Only empty values and values above 255 are changed, and the corrected text is
             ' written back into the box. The user therefore sees it even if the save is then
-            ' cancelled. CInt throws on text that is not a number.
+            ' cancelled. The checks above have let only numbers through.
             If nameforeR.Text = "" Then
                 nameforeR.Text = "0"
             ElseIf CInt(nameforeR.Text) > 255 Then
@@ -498,9 +505,8 @@ Partial Public Class Createfromcard
                 End If
 
                 ' A zero in either box gives "0" without dividing, so a games value of zero never
-                ' reaches the division below. The test compares the text to "0", which is the
-                ' value the blank-filling above writes.
-                If player1gp.Text = "0" Or player1g.Text = "0" Then
+                ' reaches the division below. The test compares numbers, so "00" counts as zero too.
+                If CInt(player1gp.Text) = 0 Or CInt(player1g.Text) = 0 Then
                     player1createrat = "0"
                 Else
                     ' The / operator divides as floating point before the Decimal conversion, so
@@ -541,7 +547,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player2gp.Text = "0" Or player2g.Text = "0" Then
+                If CInt(player2gp.Text) = 0 Or CInt(player2g.Text) = 0 Then
                     player2createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player2g.Text) / CInt(player2gp.Text)
@@ -570,7 +576,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player3gp.Text = "0" Or player3g.Text = "0" Then
+                If CInt(player3gp.Text) = 0 Or CInt(player3g.Text) = 0 Then
                     player3createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player3g.Text) / CInt(player3gp.Text)
@@ -599,7 +605,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player4gp.Text = "0" Or player4g.Text = "0" Then
+                If CInt(player4gp.Text) = 0 Or CInt(player4g.Text) = 0 Then
                     player4createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player4g.Text) / CInt(player4gp.Text)
@@ -628,7 +634,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player5gp.Text = "0" Or player5g.Text = "0" Then
+                If CInt(player5gp.Text) = 0 Or CInt(player5g.Text) = 0 Then
                     player5createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player5g.Text) / CInt(player5gp.Text)
@@ -657,7 +663,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player6gp.Text = "0" Or player6g.Text = "0" Then
+                If CInt(player6gp.Text) = 0 Or CInt(player6g.Text) = 0 Then
                     player6createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player6g.Text) / CInt(player6gp.Text)
@@ -686,7 +692,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player7gp.Text = "0" Or player7g.Text = "0" Then
+                If CInt(player7gp.Text) = 0 Or CInt(player7g.Text) = 0 Then
                     player7createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player7g.Text) / CInt(player7gp.Text)
@@ -715,7 +721,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player8gp.Text = "0" Or player8g.Text = "0" Then
+                If CInt(player8gp.Text) = 0 Or CInt(player8g.Text) = 0 Then
                     player8createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player8g.Text) / CInt(player8gp.Text)
@@ -744,7 +750,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player9gp.Text = "0" Or player9g.Text = "0" Then
+                If CInt(player9gp.Text) = 0 Or CInt(player9g.Text) = 0 Then
                     player9createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player9g.Text) / CInt(player9gp.Text)
@@ -773,7 +779,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player10gp.Text = "0" Or player10g.Text = "0" Then
+                If CInt(player10gp.Text) = 0 Or CInt(player10g.Text) = 0 Then
                     player10createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player10g.Text) / CInt(player10gp.Text)
@@ -802,7 +808,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player11gp.Text = "0" Or player11g.Text = "0" Then
+                If CInt(player11gp.Text) = 0 Or CInt(player11g.Text) = 0 Then
                     player11createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player11g.Text) / CInt(player11gp.Text)
@@ -831,7 +837,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player12gp.Text = "0" Or player12g.Text = "0" Then
+                If CInt(player12gp.Text) = 0 Or CInt(player12g.Text) = 0 Then
                     player12createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player12g.Text) / CInt(player12gp.Text)
@@ -860,7 +866,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player13gp.Text = "0" Or player13g.Text = "0" Then
+                If CInt(player13gp.Text) = 0 Or CInt(player13g.Text) = 0 Then
                     player13createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player13g.Text) / CInt(player13gp.Text)
@@ -889,7 +895,7 @@ Partial Public Class Createfromcard
                             End If
                     End Select
                 End If
-                If player14gp.Text = "0" Or player14g.Text = "0" Then
+                If CInt(player14gp.Text) = 0 Or CInt(player14g.Text) = 0 Then
                     player14createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player14g.Text) / CInt(player14gp.Text)
@@ -946,7 +952,7 @@ Partial Public Class Createfromcard
 
                 ' player16 uses the same goals-per-game bands as the outfield players above. It is
                 ' rated after the goalkeepers but written before player15.
-                If player16gp.Text = "0" Or player16g.Text = "0" Then
+                If CInt(player16gp.Text) = 0 Or CInt(player16g.Text) = 0 Then
                     player16createrat = "0"
                 Else
                     Dim tempbleerp4 As Decimal = CInt(player16g.Text) / CInt(player16gp.Text)

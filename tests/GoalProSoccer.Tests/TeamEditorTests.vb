@@ -108,9 +108,14 @@ Public Class TeamEditorTests
                    f.player8g.Text = "20" : f.player8gp.Text = "10"
                    f.player9g.Text = "12" : f.player9gp.Text = "15"
                    f.player10g.Text = "5" : f.player10gp.Text = "4"
+                   ' 3 goals in "00" games rate 0, as in "0" games.
+                   f.player7g.Text = "3" : f.player7gp.Text = "00"
                    f.gk0rat.SelectedItem = "Elite"
                    f.HSG.SelectedIndex = 0
                    f.HAG.SelectedIndex = 0
+                   f.player6g.Text = "Two"
+                   Assert.Equal("Please use only numbers for goals and games." & vbLf, Ui.Messages(Sub() Ui.ChooseFile(teamfile, f.Button3)))
+                   f.player6g.Text = ""
                    Ui.ChooseFile(teamfile, f.Button3)
                    Assert.True(File.Exists(teamfile))
                    f.Button4.PerformClick()
@@ -121,6 +126,7 @@ Public Class TeamEditorTests
                    Assert.Equal("4", menu.homestarters.Rows(8).Cells(2).Value)
                    Assert.Equal("3", menu.homestarters.Rows(9).Cells(2).Value)
                    Assert.Equal("2", menu.homestarters.Rows(10).Cells(2).Value)
+                   Assert.Equal("0", menu.homestarters.Rows(7).Cells(2).Value)
                    Assert.Equal("8", menu.homebench.Rows(5).Cells(2).Value)
                    Assert.Equal("A", menu.home_ho.Text)
                    Assert.Equal("D", menu.home_ro.Text)
@@ -170,6 +176,9 @@ Public Class TeamEditorTests
                    f.Teamname2.Text = "Town"
                    f.player7.Text = " "
                    Assert.Equal("Please make sure all player spots are filled." & vbLf, Ui.Messages(Sub() Ui.ChooseFile(teamfile, f.Button3)))
+                   f.player7.Text = "Player 7"
+                   f.nameforeR.Text = "Red"
+                   Assert.Equal("Please use only numbers for the team name's colours." & vbLf, Ui.Messages(Sub() Ui.ChooseFile(teamfile, f.Button3)))
                    Assert.False(File.Exists(teamfile))
                    f.Button4.PerformClick()
                End Sub)
