@@ -377,13 +377,13 @@ Partial Public Class Form2
             ' Bench rows 0 to 4 are written with the same three-field layout and "-" stripping as
             ' the starters.
             If Visitorbench(3, 0).Value.substring(0, 1) = "-" Then
-                If Visitorbench(1, 0).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 0).Value.ToString)
                 End If
             Else
-                If Visitorbench(1, 0).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 0).Value.ToString & "  " & vbTab & Visitorbench(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 0).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 0).Value.ToString & "  " & vbTab & Visitorbench(1, 0).Value.ToString)
@@ -391,13 +391,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench(3, 1).Value.substring(0, 1) = "-" Then
-                If Visitorbench(1, 1).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 1).Value.ToString)
                 End If
             Else
-                If Visitorbench(1, 1).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 1).Value.ToString & "  " & vbTab & Visitorbench(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 1).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 1).Value.ToString & "  " & vbTab & Visitorbench(1, 1).Value.ToString)
@@ -405,13 +405,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench(3, 2).Value.substring(0, 1) = "-" Then
-                If Visitorbench(1, 2).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 2).Value.ToString)
                 End If
             Else
-                If Visitorbench(1, 2).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 2).Value.ToString & "  " & vbTab & Visitorbench(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 2).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 2).Value.ToString & "  " & vbTab & Visitorbench(1, 2).Value.ToString)
@@ -419,13 +419,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench(3, 3).Value.substring(0, 1) = "-" Then
-                If Visitorbench(1, 3).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 3).Value.ToString)
                 End If
             Else
-                If Visitorbench(1, 3).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 3).Value.ToString & "  " & vbTab & Visitorbench(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 3).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 3).Value.ToString & "  " & vbTab & Visitorbench(1, 3).Value.ToString)
@@ -433,13 +433,13 @@ Partial Public Class Form2
             End If
 
             If Visitorbench(3, 4).Value.substring(0, 1) = "-" Then
-                If Visitorbench(1, 4).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & Visitorbench(1, 4).Value.ToString)
                 End If
             Else
-                If Visitorbench(1, 4).Value.substring(0, 1) = "-" Then
+                If Strings.Left(Visitorbench(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & Visitorbench(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 4).Value.ToString & "  " & vbTab & Visitorbench(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & Visitorbench(4, 4).Value.ToString & "  " & vbTab & "  " & Visitorbench(3, 4).Value.ToString & "  " & vbTab & Visitorbench(1, 4).Value.ToString)
@@ -448,7 +448,7 @@ Partial Public Class Form2
 
             ' Bench row 5 is written as a keeper line after the other bench rows. It has blank
             ' goals and cards fields, and only its index-1 cell is used.
-            If Visitorbench(1, 5).Value.substring(0, 1) = "-" Then
+            If Strings.Left(Visitorbench(1, 5).Value, 1) = "-" Then
                 SW.WriteLine("     " & vbTab & "     " & vbTab & Visitorbench(1, 5).Value.Remove(0, 1).ToString & " (GK)")
             Else
                 SW.WriteLine("     " & vbTab & "     " & vbTab & Visitorbench(1, 5).Value.ToString & " (GK)")
@@ -618,13 +618,13 @@ Partial Public Class Form2
             ' Home bench rows 0 to 4 have padded cards cells, so the Substring check on index 3
             ' has at least one character to read.
             If homebench(3, 0).Value.substring(0, 1) = "-" Then
-                If homebench(1, 0).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 0).Value.ToString & "  " & vbTab & "  " & homebench(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 0).Value.ToString & "  " & vbTab & "  " & homebench(3, 0).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 0).Value.ToString)
                 End If
             Else
-                If homebench(1, 0).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 0).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 0).Value.ToString & "  " & vbTab & "  " & homebench(3, 0).Value.ToString & "  " & vbTab & homebench(1, 0).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 0).Value.ToString & "  " & vbTab & "  " & homebench(3, 0).Value.ToString & "  " & vbTab & homebench(1, 0).Value.ToString)
@@ -632,13 +632,13 @@ Partial Public Class Form2
             End If
 
             If homebench(3, 1).Value.substring(0, 1) = "-" Then
-                If homebench(1, 1).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 1).Value.ToString & "  " & vbTab & "  " & homebench(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 1).Value.ToString & "  " & vbTab & "  " & homebench(3, 1).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 1).Value.ToString)
                 End If
             Else
-                If homebench(1, 1).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 1).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 1).Value.ToString & "  " & vbTab & "  " & homebench(3, 1).Value.ToString & "  " & vbTab & homebench(1, 1).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 1).Value.ToString & "  " & vbTab & "  " & homebench(3, 1).Value.ToString & "  " & vbTab & homebench(1, 1).Value.ToString)
@@ -646,13 +646,13 @@ Partial Public Class Form2
             End If
 
             If homebench(3, 2).Value.substring(0, 1) = "-" Then
-                If homebench(1, 2).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 2).Value.ToString & "  " & vbTab & "  " & homebench(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 2).Value.ToString & "  " & vbTab & "  " & homebench(3, 2).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 2).Value.ToString)
                 End If
             Else
-                If homebench(1, 2).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 2).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 2).Value.ToString & "  " & vbTab & "  " & homebench(3, 2).Value.ToString & "  " & vbTab & homebench(1, 2).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 2).Value.ToString & "  " & vbTab & "  " & homebench(3, 2).Value.ToString & "  " & vbTab & homebench(1, 2).Value.ToString)
@@ -660,13 +660,13 @@ Partial Public Class Form2
             End If
 
             If homebench(3, 3).Value.substring(0, 1) = "-" Then
-                If homebench(1, 3).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 3).Value.ToString & "  " & vbTab & "  " & homebench(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 3).Value.ToString & "  " & vbTab & "  " & homebench(3, 3).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 3).Value.ToString)
                 End If
             Else
-                If homebench(1, 3).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 3).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 3).Value.ToString & "  " & vbTab & "  " & homebench(3, 3).Value.ToString & "  " & vbTab & homebench(1, 3).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 3).Value.ToString & "  " & vbTab & "  " & homebench(3, 3).Value.ToString & "  " & vbTab & homebench(1, 3).Value.ToString)
@@ -674,13 +674,13 @@ Partial Public Class Form2
             End If
 
             If homebench(3, 4).Value.substring(0, 1) = "-" Then
-                If homebench(1, 4).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 4).Value.ToString & "  " & vbTab & "  " & homebench(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 4).Value.ToString & "  " & vbTab & "  " & homebench(3, 4).Value.Remove(0, 1).ToString & "  " & vbTab & homebench(1, 4).Value.ToString)
                 End If
             Else
-                If homebench(1, 4).Value.substring(0, 1) = "-" Then
+                If Strings.Left(homebench(1, 4).Value, 1) = "-" Then
                     SW.WriteLine("  " & homebench(4, 4).Value.ToString & "  " & vbTab & "  " & homebench(3, 4).Value.ToString & "  " & vbTab & homebench(1, 4).Value.Remove(0, 1).ToString)
                 Else
                     SW.WriteLine("  " & homebench(4, 4).Value.ToString & "  " & vbTab & "  " & homebench(3, 4).Value.ToString & "  " & vbTab & homebench(1, 4).Value.ToString)
@@ -689,7 +689,7 @@ Partial Public Class Form2
 
             ' The home bench keeper comes from row 5, index 1, and is written last in the home
             ' block.
-            If homebench(1, 5).Value.substring(0, 1) = "-" Then
+            If Strings.Left(homebench(1, 5).Value, 1) = "-" Then
                 SW.WriteLine("     " & vbTab & "     " & vbTab & homebench(1, 5).Value.Remove(0, 1).ToString & " (GK)")
             Else
                 SW.WriteLine("     " & vbTab & "     " & vbTab & homebench(1, 5).Value.ToString & " (GK)")

@@ -30,11 +30,9 @@ Partial Public Class Form2
         HFWD4 = "-"
         HFWD5 = "-"
 
-        ' A row takes part only if its name does not start with "-" or a space. This is also why
-        ' no real entry can be confused with the "-" empty-slot marker. Substring(0, 1) needs at
-        ' least one character, so every name cell must be non-empty. VB's And evaluates both
-        ' sides, so both Substring calls always run.
-        If homebench(1, 0).Value.substring(0, 1) <> "-" And homebench(1, 0).Value.substring(0, 1) <> " " Then
+        ' A row takes part only if its name is not empty and does not start with "-" or a space.
+        ' This is also why no real entry can be confused with the "-" empty-slot marker.
+        If Strings.Left(homebench(1, 0).Value, 1) <> "-" And Strings.Left(homebench(1, 0).Value, 1) <> " " And homebench(1, 0).Value <> "" Then
             ' The first qualifying row needs no comparison because every list is still empty.
             ' "M-D" counts as both defence and midfield, so one player can fill a slot in two
             ' lists.
@@ -56,7 +54,7 @@ Partial Public Class Form2
 
         ' Row 1 can only meet a list holding zero or one name, and that name can only come from
         ' row 0.
-        If homebench(1, 1).Value.substring(0, 1) <> "-" And homebench(1, 1).Value.substring(0, 1) <> " " Then
+        If Strings.Left(homebench(1, 1).Value, 1) <> "-" And Strings.Left(homebench(1, 1).Value, 1) <> " " And homebench(1, 1).Value <> "" Then
             If homebench(0, 1).Value = "DEF" Or homebench(0, 1).Value = "M-D" Then
                 ' An empty slot 1 here means row 0 did not qualify for this list, or its name was
                 ' skipped. Row 1 then goes to the top without any rating check.
@@ -112,7 +110,7 @@ Partial Public Class Form2
         ' From row 2 on, a list can hold several names. The code finds each occupant's rating by
         ' matching the slot's name against the bench name cells, so this ranking assumes each name
         ' appears in only one bench row.
-        If homebench(1, 2).Value.substring(0, 1) <> "-" And homebench(1, 2).Value.substring(0, 1) <> " " Then
+        If Strings.Left(homebench(1, 2).Value, 1) <> "-" And Strings.Left(homebench(1, 2).Value, 1) <> " " And homebench(1, 2).Value <> "" Then
             If homebench(0, 2).Value = "DEF" Or homebench(0, 2).Value = "M-D" Then
                 ' Slot 2 is only ever filled after slot 1, so an empty slot 1 means the list is
                 ' empty and row 2 goes straight to the top.
@@ -280,7 +278,7 @@ Partial Public Class Form2
 
         ' Row 3 can meet zero to three filled slots, and any occupant may have come from rows 0, 1
         ' or 2. Each state has its own branch below.
-        If homebench(1, 3).Value.substring(0, 1) <> "-" And homebench(1, 3).Value.substring(0, 1) <> " " Then
+        If Strings.Left(homebench(1, 3).Value, 1) <> "-" And Strings.Left(homebench(1, 3).Value, 1) <> " " And homebench(1, 3).Value <> "" Then
             If homebench(0, 3).Value = "DEF" Or homebench(0, 3).Value = "M-D" Then
                 ' An empty list takes row 3 at the top without a comparison. Slots are always
                 ' filled from the top, so checking that slots 1 to 3 are all "-" is the empty
@@ -603,7 +601,7 @@ Partial Public Class Form2
 
         ' Row 4 is the last bench row, so its insertion finishes the lists. At most five rows
         ' exist, so a list can never need more than five slots.
-        If homebench(1, 4).Value.substring(0, 1) <> "-" And homebench(1, 4).Value.substring(0, 1) <> " " Then
+        If Strings.Left(homebench(1, 4).Value, 1) <> "-" And Strings.Left(homebench(1, 4).Value, 1) <> " " And homebench(1, 4).Value <> "" Then
             If homebench(0, 4).Value = "DEF" Or homebench(0, 4).Value = "M-D" Then
                 ' An empty list takes row 4 at the top without a comparison. The four "-" tests
                 ' stand for "no earlier row qualified for this list."

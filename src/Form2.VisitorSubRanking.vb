@@ -35,11 +35,10 @@ Partial Public Class Form2
 
         '---------------------RANKING 0-----------------------
         '---------------------RANKING 0-----------------------
-        If Visitorbench(1, 0).Value.substring(0, 1) <> "-" And Visitorbench(1, 0).Value.substring(0, 1) <> " " Then
+        If Strings.Left(Visitorbench(1, 0).Value, 1) <> "-" And Strings.Left(Visitorbench(1, 0).Value, 1) <> " " And Visitorbench(1, 0).Value <> "" Then
             ' Only rows whose name does not begin with "-" or a space reach this point, so no
             ' stored name can ever equal the "-" marker. A name padded with a leading space is
-            ' treated as an empty row. The name cell must hold at least one character, since
-            ' Substring(0, 1) throws on an empty string. Codes map to lists this way: DEF and M-D
+            ' treated as an empty row, as is an empty name. Codes map to lists this way: DEF and M-D
             ' to defenders; M-D, MID and M-F to midfielders; M-F and FWD to forwards. Any other
             ' code puts the row in no list. Row 0 always lands in slot 1, because every list is
             ' still empty.
@@ -57,7 +56,7 @@ Partial Public Class Form2
         End If
         '---------------------RANKING 1-----------------------
         '---------------------RANKING 1-----------------------
-        If Visitorbench(1, 1).Value.substring(0, 1) <> "-" And Visitorbench(1, 1).Value.substring(0, 1) <> " " Then
+        If Strings.Left(Visitorbench(1, 1).Value, 1) <> "-" And Strings.Left(Visitorbench(1, 1).Value, 1) <> " " And Visitorbench(1, 1).Value <> "" Then
             If Visitorbench(0, 1).Value = "DEF" Or Visitorbench(0, 1).Value = "M-D" Then
                 If VDEF1 = "-" Then
                     VDEF1 = Visitorbench(1, 1).Value
@@ -104,7 +103,7 @@ Partial Public Class Form2
         End If
         '---------------------RANKING 2-----------------------
         '---------------------RANKING 2-----------------------
-        If Visitorbench(1, 2).Value.substring(0, 1) <> "-" And Visitorbench(1, 2).Value.substring(0, 1) <> " " Then
+        If Strings.Left(Visitorbench(1, 2).Value, 1) <> "-" And Strings.Left(Visitorbench(1, 2).Value, 1) <> " " And Visitorbench(1, 2).Value <> "" Then
             If Visitorbench(0, 2).Value = "DEF" Or Visitorbench(0, 2).Value = "M-D" Then
                 ' The lists hold names only, so from here on a slot's rating is found by matching
                 ' its name against column 1 of the earlier rows and reading that row's column 2.
@@ -247,7 +246,7 @@ Partial Public Class Form2
         End If
         '---------------------RANKING 3-----------------------
         '---------------------RANKING 3-----------------------
-        If Visitorbench(1, 3).Value.substring(0, 1) <> "-" And Visitorbench(1, 3).Value.substring(0, 1) <> " " Then
+        If Strings.Left(Visitorbench(1, 3).Value, 1) <> "-" And Strings.Left(Visitorbench(1, 3).Value, 1) <> " " And Visitorbench(1, 3).Value <> "" Then
             If Visitorbench(0, 3).Value = "DEF" Or Visitorbench(0, 3).Value = "M-D" Then
                 ' Because slots fill without gaps, the extra "-" checks on later slots do not
                 ' change which branch runs; they only spell out each fill state.
@@ -548,7 +547,7 @@ Partial Public Class Form2
         '---------------------RANKING 4-----------------------
         '---------------------RANKING 4-----------------------
         '---------------------RANKING 4-----------------------
-        If Visitorbench(1, 4).Value.substring(0, 1) <> "-" And Visitorbench(1, 4).Value.substring(0, 1) <> " " Then
+        If Strings.Left(Visitorbench(1, 4).Value, 1) <> "-" And Strings.Left(Visitorbench(1, 4).Value, 1) <> " " And Visitorbench(1, 4).Value <> "" Then
             ' Row 4 is the last bench row and the only one that can fill slot 5 of any list.
             If Visitorbench(0, 4).Value = "DEF" Or Visitorbench(0, 4).Value = "M-D" Then
                 ' All four earlier slots empty means no earlier row joined this list, so row 4

@@ -526,12 +526,11 @@ Partial Public Class Form2
         ' that cell from showing in the inverted selection colours.
         homebench.ClearSelection()
         homestarters.ClearSelection()
-        ' The strike-through test reads the first character of each bench name in column 1. Every
-        ' bench name must therefore be a non-empty string. An empty value makes Substring(0, 1)
-        ' throw, and Nothing fails before the call. A name such as "-Smith" is drawn struck
+        ' The strike-through test reads the first character of each bench name in column 1, and
+        ' Strings.Left gives "" for an empty name. A name such as "-Smith" is drawn struck
         ' through, and any other first character leaves the default font.
-        Dim rawsub As String = homebench(1, 0).Value.Substring(0, 1)
-        Dim firstchar As String = rawsub.Substring(0, 1)
+        Dim rawsub As String = homebench(1, 0).Value
+        Dim firstchar As String = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 0).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
@@ -541,35 +540,35 @@ Partial Public Class Form2
         ' font, and the rest of the row keeps the grid's font. The new Font is assigned through
         ' Style.Font, so the colours set above on this cell stay as they are.
         rawsub = homebench(1, 1).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 1).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = homebench(1, 2).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 2).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = homebench(1, 3).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 3).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = homebench(1, 4).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 4).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = homebench(1, 5).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             homebench(1, 5).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
@@ -1010,45 +1009,45 @@ Partial Public Class Form2
         ' reason as on the home grids.
         Visitorbench.ClearSelection()
         Visitorstarters.ClearSelection()
-        ' The visitor bench has the same precondition as the home bench. Each name in column 1
-        ' must be non-empty, and a leading "-" strikes the name through.
-        rawsub = Visitorbench(1, 0).Value.Substring(0, 1)
-        firstchar = rawsub.Substring(0, 1)
+        ' The visitor bench takes the same test as the home bench: a leading "-" strikes the name
+        ' through.
+        rawsub = Visitorbench(1, 0).Value
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 0).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = Visitorbench(1, 1).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 1).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = Visitorbench(1, 2).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 2).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = Visitorbench(1, 3).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 3).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = Visitorbench(1, 4).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 4).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)
         Else
         End If
         rawsub = Visitorbench(1, 5).Value
-        firstchar = rawsub.Substring(0, 1)
+        firstchar = Strings.Left(rawsub, 1)
         If firstchar = "-" Then
             Visitorbench(1, 5).Style.Font _
             = New Font(New FontFamily("Microsoft sans serif"), 8.25, FontStyle.Strikeout)

@@ -79,7 +79,11 @@ Public Class CpuTests
     <Fact>
     Sub CpuReplacesAnInjuredStarterFromHisPositionList()
         Ui.Run(Sub()
-                   Dim game = Ui.StartMatch(Sub(menu) menu.vcontrol.SelectedIndex = 1)
+                   ' The team file left the first bench name empty.
+                   Dim game = Ui.StartMatch(Sub(menu)
+                                                menu.vcontrol.SelectedIndex = 1
+                                                menu.visitorbench(1, 0).Value = ""
+                                            End Sub)
                    ' Forward Abe Head (row 9) is hurt. The visitors' best bench forward is Ed
                    ' Spare; the best midfielder Gil Spare is rated the same.
                    Injure(game.Visitorstarters, 9)

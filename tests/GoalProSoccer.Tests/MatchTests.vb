@@ -2,15 +2,17 @@ Public Class MatchTests
     <Fact>
     Sub BoxScoreIsSavedAsText()
         Ui.Run(Sub()
-                   Dim game = Ui.StartMatch()
+                   ' The team file left the home side's second keeper empty.
+                   Dim game = Ui.StartMatch(Sub(menu) menu.homebench(1, 5).Value = "")
                    ' The home keeper has taken a shoot-out kick, which marks his name.
                    game.homestarters(1, 0).Value = "-Tom Keeper"
                    Dim saved = Path.Combine(Path.GetTempPath(), "boxscore-test.txt")
                    File.Delete(saved)
-                   Ui.ChooseFile(saved, game.Button5)
+                   Assert.Equal("", Ui.Messages(Sub() Ui.ChooseFile(saved, game.Button5)))
                    Dim lines = File.ReadAllLines(saved)
                    Assert.Equal("Rovers @ Harbour United   (Quay Park)", lines(0))
                    Assert.Contains("     " & vbTab & "     " & vbTab & "Tom Keeper (GK)", lines)
+                   Assert.Contains("     " & vbTab & "     " & vbTab & " (GK)", lines)
                End Sub)
     End Sub
 
