@@ -276,10 +276,10 @@ Partial Public Class Createfromcard
     End Sub
 
     ''' <summary>
-    ''' Keeps the comma (code 44) out of the names, which are written into the comma-separated
-    ''' team file, where a comma would shift every later field.
+    ''' Keeps the comma (code 44) out of the names, the stadium, the country and the league, which
+    ''' are written into the comma-separated team file, where a comma would shift every later field.
     ''' </summary>
-    Private Sub Teamname1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Teamname1.KeyPress, Teamname2.KeyPress, teamabb.KeyPress, player0.KeyPress, player1.KeyPress, player2.KeyPress, player3.KeyPress, player4.KeyPress, player5.KeyPress, player6.KeyPress, player7.KeyPress, player8.KeyPress, player9.KeyPress, player10.KeyPress, player11.KeyPress, player12.KeyPress, player13.KeyPress, player14.KeyPress, player15.KeyPress, player16.KeyPress
+    Private Sub Teamname1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Teamname1.KeyPress, Teamname2.KeyPress, teamabb.KeyPress, player0.KeyPress, player1.KeyPress, player2.KeyPress, player3.KeyPress, player4.KeyPress, player5.KeyPress, player6.KeyPress, player7.KeyPress, player8.KeyPress, player9.KeyPress, player10.KeyPress, player11.KeyPress, player12.KeyPress, player13.KeyPress, player14.KeyPress, player15.KeyPress, player16.KeyPress, stadium.KeyPress, country.KeyPress, league.KeyPress
         If Asc(e.KeyChar) = 44 Then
             e.KeyChar = Chr(0)
             e.Handled = True

@@ -198,6 +198,8 @@ Public Class TeamEditorTests
                    Assert.Equal("Bay City", f.Teamname1.Text)
                    TypeInto(f.player16, "Smith, Jr.")
                    Assert.Equal("Smith Jr.", f.player16.Text)
+                   TypeInto(f.stadium, "Park, North")
+                   Assert.Equal("Park North", f.stadium.Text)
                    f.Button4.PerformClick()
                End Sub)
     End Sub
